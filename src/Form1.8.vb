@@ -111,7 +111,7 @@ Partial Public Class Form1
             NacitajCasArch()
 
             Hod = Hour(Now)
-            Den = Day(Now)
+            Den = DateAndTime.Day(Now)
             DenVT = Weekday(Now, FirstDayOfWeek.Monday)
             Mes = Month(Now)
             Rok = Year(Now)

@@ -70,8 +70,6 @@ Partial Public Class Form1
         For i = 0 To 1026 'KanMaxIndex
             Sprava(i) = 0
         Next i
-        'vystupna striedka/doba merania
-        PVReport = Convert.ToInt32(frmGNRSetup.nudPVReport.Value)
         If (My.Computer.FileSystem.FileExists("GNRSetup.def")) Then
             Using MyParser As New FileIO.TextFieldParser("GNRSetup.def")
                 MyParser.TextFieldType = FieldType.Delimited
@@ -212,6 +210,8 @@ Partial Public Class Form1
             frmGNRSetup.tbprac.Text = pracDir
             frmGNRSetup.VytvorStructDir(pracDir)
         End If
+        'vystupna striedka/doba merania
+        PVReport = Convert.ToInt32(frmGNRSetup.nudPVReport.Value)
     End Sub
     Public Function PrepocitajNaI(ByVal x As Single, ByVal k As Integer) As Integer
         Try

@@ -1,0 +1,92 @@
+Imports System.Reflection
+
+''' <summary>
+''' Starts the program's main window in a folder of its own, as a new process would, and answers its
+''' message boxes and file dialogs the way a user does: a timer finds them open and fills them in.
+''' </summary>
+Module Pomocnik
+    Public Spravy As New List(Of String)
+    Private ReadOnly Odpovede As New Queue(Of Object)
+    Private WithEvents Casovac As Timer
+
+    Public Function NovyPriecinok() As String
+        Dim d As String = Path.Combine(Path.GetTempPath(), "ixl" & Path.GetRandomFileName())
+        Directory.CreateDirectory(d)
+        Return d
+    End Function
+
+    ''' <summary>
+    ''' Disposes the forms of an earlier start and clears the module values a new process starts
+    ''' without, then starts the program with the given folder as its current one.
+    ''' </summary>
+    Public Function Spusti(ByVal priecinok As String) As Form1
+        With Global.IXLEREL.My.MyProject.Forms
+            .Form1 = Nothing : .frmGNRSetup = Nothing : .frmSetup = Nothing : .frmWelrivex = Nothing
+            .frmFind = Nothing : .frmReport = Nothing : .frmHelp = Nothing : .frmZal = Nothing : .frmJoinCSV = Nothing
+        End With
+        For Each f As FieldInfo In GetType(Defs).GetFields(BindingFlags.Public Or BindingFlags.Static)
+            If f.IsLiteral Then Continue For
+            If f.FieldType.IsArray Then
+                Dim a As Array = f.GetValue(Nothing)
+                If a.Length < 100000 Then Array.Clear(a, 0, a.Length)
+            ElseIf f.FieldType.IsValueType Then
+                f.SetValue(Nothing, Activator.CreateInstance(f.FieldType))
+            Else
+                f.SetValue(Nothing, Nothing)
+            End If
+        Next
+        Spravy.Clear()
+        Odpovede.Clear()
+        If Casovac Is Nothing Then Casovac = New Timer With {.Interval = 50}
+        Casovac.Start()
+        Directory.SetCurrentDirectory(priecinok)
+        Global.IXLEREL.My.MyProject.Forms.Form1.Show()
+        Application.DoEvents()
+        Return Global.IXLEREL.My.MyProject.Forms.Form1
+    End Function
+
+    ''' <summary>The next file dialog of this kind gets this path and its Open or Save button.</summary>
+    Public Sub OdpovedzSubor(ByVal dialog As FileDialog, ByVal cesta As String)
+        Odpovede.Enqueue(New KeyValuePair(Of FileDialog, String)(dialog, cesta))
+    End Sub
+
+    ''' <summary>The next message box is answered with this button; without one it gets OK.</summary>
+    Public Sub OdpovedzSpravu(ByVal vysledok As DialogResult)
+        Odpovede.Enqueue(vysledok)
+    End Sub
+
+    Public Function Pole(ByVal o As Object, ByVal meno As String, Optional ByVal typ As Type = Nothing) As Object
+        If typ Is Nothing Then typ = o.GetType()
+        Return typ.GetField(meno, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
+    End Function
+
+    ''' <summary>Lets the program run its messages for a while, as it does between a user's clicks.</summary>
+    Public Sub Pockaj(ByVal ms As Integer)
+        Dim koniec As Date = Now.AddMilliseconds(ms)
+        While Now < koniec
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        End While
+    End Sub
+
+    Private Sub Casovac_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Casovac.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Visible Then Continue For
+            If f.GetType().Name = "MessageBoxForm" Then
+                Spravy.Add(Pole(f, "msgbox_text"))
+                If Odpovede.Count > 0 AndAlso TypeOf Odpovede.Peek() Is DialogResult Then
+                    f.DialogResult = Odpovede.Dequeue()
+                Else
+                    f.DialogResult = DialogResult.OK
+                End If
+            ElseIf Odpovede.Count > 0 AndAlso TypeOf Odpovede.Peek() Is KeyValuePair(Of FileDialog, String) Then
+                Dim p As KeyValuePair(Of FileDialog, String) = Odpovede.Peek()
+                If Pole(p.Key, "form", GetType(CommonDialog)) Is f Then
+                    Odpovede.Dequeue()
+                    Pole(p.Key, "fileNameComboBox", GetType(FileDialog)).Text = p.Value
+                    Pole(p.Key, "openSaveButton", GetType(FileDialog)).PerformClick()
+                End If
+            End If
+        Next
+    End Sub
+End Module
