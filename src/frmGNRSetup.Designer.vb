@@ -71,38 +71,38 @@ Partial Class frmGNRSetup
         '
         'rbEth
         '
-        Me.rbEth.AutoSize = True
         Me.rbEth.Location = New System.Drawing.Point(15, 20)
         Me.rbEth.Name = "rbEth"
+        Me.rbEth.Size = New System.Drawing.Size(90, 20)
         Me.rbEth.TabIndex = 0
         Me.rbEth.Text = "Ethernet"
         '
         'rb232
         '
-        Me.rb232.AutoSize = True
         Me.rb232.Location = New System.Drawing.Point(15, 60)
         Me.rb232.Name = "rb232"
+        Me.rb232.Size = New System.Drawing.Size(90, 20)
         Me.rb232.TabIndex = 1
         Me.rb232.Text = "RS232"
         '
         'Label1
         '
-        Me.Label1.AutoSize = True
         Me.Label1.Location = New System.Drawing.Point(110, 22)
         Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(58, 17)
         Me.Label1.TabIndex = 2
         Me.Label1.Text = "IP adresa"
         '
         'tbIPAdr
         '
-        Me.tbIPAdr.Location = New System.Drawing.Point(170, 19)
+        Me.tbIPAdr.Location = New System.Drawing.Point(172, 19)
         Me.tbIPAdr.Name = "tbIPAdr"
         Me.tbIPAdr.Size = New System.Drawing.Size(110, 20)
         Me.tbIPAdr.TabIndex = 3
         '
         'nudPort
         '
-        Me.nudPort.Location = New System.Drawing.Point(285, 19)
+        Me.nudPort.Location = New System.Drawing.Point(288, 19)
         Me.nudPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.nudPort.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
         Me.nudPort.Name = "nudPort"
@@ -156,41 +156,41 @@ Partial Class frmGNRSetup
         '
         'rbA1
         '
-        Me.rbA1.AutoSize = True
         Me.rbA1.Location = New System.Drawing.Point(0, 4)
         Me.rbA1.Name = "rbA1"
+        Me.rbA1.Size = New System.Drawing.Size(100, 20)
         Me.rbA1.TabIndex = 0
         Me.rbA1.Text = "každú hodinu"
         '
         'rbA2
         '
-        Me.rbA2.AutoSize = True
-        Me.rbA2.Location = New System.Drawing.Point(100, 4)
+        Me.rbA2.Location = New System.Drawing.Point(105, 4)
         Me.rbA2.Name = "rbA2"
+        Me.rbA2.Size = New System.Drawing.Size(70, 20)
         Me.rbA2.TabIndex = 1
         Me.rbA2.Text = "denne"
         '
         'rbA3
         '
-        Me.rbA3.AutoSize = True
-        Me.rbA3.Location = New System.Drawing.Point(170, 4)
+        Me.rbA3.Location = New System.Drawing.Point(180, 4)
         Me.rbA3.Name = "rbA3"
+        Me.rbA3.Size = New System.Drawing.Size(80, 20)
         Me.rbA3.TabIndex = 2
         Me.rbA3.Text = "týždenne"
         '
         'rbA4
         '
-        Me.rbA4.AutoSize = True
         Me.rbA4.Location = New System.Drawing.Point(0, 26)
         Me.rbA4.Name = "rbA4"
+        Me.rbA4.Size = New System.Drawing.Size(100, 20)
         Me.rbA4.TabIndex = 3
         Me.rbA4.Text = "mesačne"
         '
         'rbA5
         '
-        Me.rbA5.AutoSize = True
-        Me.rbA5.Location = New System.Drawing.Point(100, 26)
+        Me.rbA5.Location = New System.Drawing.Point(105, 26)
         Me.rbA5.Name = "rbA5"
+        Me.rbA5.Size = New System.Drawing.Size(70, 20)
         Me.rbA5.TabIndex = 4
         Me.rbA5.Text = "ročne"
         '
@@ -241,42 +241,42 @@ Partial Class frmGNRSetup
         '
         'rbR1
         '
-        Me.rbR1.AutoSize = True
         Me.rbR1.Checked = True
         Me.rbR1.Location = New System.Drawing.Point(0, 4)
         Me.rbR1.Name = "rbR1"
+        Me.rbR1.Size = New System.Drawing.Size(75, 20)
         Me.rbR1.TabIndex = 0
         Me.rbR1.Text = "aktuálna"
         '
         'rbR2
         '
-        Me.rbR2.AutoSize = True
-        Me.rbR2.Location = New System.Drawing.Point(80, 4)
+        Me.rbR2.Location = New System.Drawing.Point(78, 4)
         Me.rbR2.Name = "rbR2"
+        Me.rbR2.Size = New System.Drawing.Size(70, 20)
         Me.rbR2.TabIndex = 1
         Me.rbR2.Text = "priemer"
         '
         'rbR3
         '
-        Me.rbR3.AutoSize = True
-        Me.rbR3.Location = New System.Drawing.Point(160, 4)
+        Me.rbR3.Location = New System.Drawing.Point(150, 4)
         Me.rbR3.Name = "rbR3"
+        Me.rbR3.Size = New System.Drawing.Size(50, 20)
         Me.rbR3.TabIndex = 2
         Me.rbR3.Text = "min"
         '
         'rbR4
         '
-        Me.rbR4.AutoSize = True
-        Me.rbR4.Location = New System.Drawing.Point(210, 4)
+        Me.rbR4.Location = New System.Drawing.Point(202, 4)
         Me.rbR4.Name = "rbR4"
+        Me.rbR4.Size = New System.Drawing.Size(50, 20)
         Me.rbR4.TabIndex = 3
         Me.rbR4.Text = "max"
         '
         'rbR5
         '
-        Me.rbR5.AutoSize = True
-        Me.rbR5.Location = New System.Drawing.Point(265, 4)
+        Me.rbR5.Location = New System.Drawing.Point(254, 4)
         Me.rbR5.Name = "rbR5"
+        Me.rbR5.Size = New System.Drawing.Size(75, 20)
         Me.rbR5.TabIndex = 4
         Me.rbR5.Text = "min-max"
         '
