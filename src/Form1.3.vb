@@ -254,8 +254,8 @@ Partial Public Class Form1
                 ' In USB mode the raw Min/Max are taken as the display range with no conversion.
                 Alarm1(i) = ZobOd(i) + (ZobDo(i) - ZobOd(i)) * 9 / 10
                 Alarm2(i) = ZobDo(i)
-                Alarm1V(i) = ZobOd(i)
-                Alarm2V(i) = ZobDo(i) + (ZobDo(i) - ZobOd(i)) * 9 / 10
+                Alarm1V(i) = ZobOd(i) + (ZobDo(i) - ZobOd(i)) * 9 / 10
+                Alarm2V(i) = ZobDo(i)
             Next i
         Else
             For i As Integer = 0 To 12 - 1
@@ -409,9 +409,9 @@ Partial Public Class Form1
 
                 Dim xx As Integer
                 Dim repo As Integer
-                ' InStrRev gives the 1-based position of the last backslash. For "C:\dbf\a.dba",
-                ' xx = 7 and the length is 12, so Right takes 5 characters: "a.dba".
-                xx = InStrRev(OpenFileDialog2.FileName, "\", -1, CompareMethod.Binary) 'DAJ POSLEDNY VYSKYT "\"
+                ' InStrRev gives the 1-based position of the last backslash or slash. For
+                ' "C:\dbf\a.dba", xx = 7 and the length is 12, so Right takes 5 characters: "a.dba".
+                xx = Math.Max(InStrRev(OpenFileDialog2.FileName, "\", -1, CompareMethod.Binary), InStrRev(OpenFileDialog2.FileName, "/")) 'DAJ POSLEDNY VYSKYT "\"
                 repo = Len(OpenFileDialog2.FileName)
                 MenoSuboru = Microsoft.VisualBasic.Right(OpenFileDialog2.FileName, repo - xx) ' ZISTI MENO SUBORU V KTOROM SA JE OBSAH
 

@@ -25,8 +25,8 @@ Partial Public Class Form1
             If ZdrojDat = 3 Then ZapisSubor()
             FileZdroj = OpenFileDialog1.FileName
             ' Example: for C:\x\dbf\a.csv, pos1 is 9 and the length is 14, so MenoSuboru is
-            ' "a.csv". Without any backslash, InStrRev returns 0 and the whole name is kept.
-            pos1 = InStrRev(FileZdroj, "\")
+            ' "a.csv". Without any backslash or slash, InStrRev returns 0 and the whole name is kept.
+            pos1 = Math.Max(InStrRev(FileZdroj, "\"), InStrRev(FileZdroj, "/"))
             dlzka = Len(FileZdroj)
             MenoSuboru = Strings.Right(FileZdroj, dlzka - pos1)
             ' Only a lowercase ".csv" is swapped, and every occurrence in the path is changed.
@@ -425,6 +425,8 @@ Partial Public Class Form1
                     DecPlace(4) = 1
                     DecPlace(5) = 1
 
+                    ' The ranges and alarm levels are taken as they are in the file, as for a .csv.
+                    ZdrojDat = 3
                     NastavABAC()
                     InitKanalyUdalosti()
                     ' This is called after the defaults above are set and while mds points to the

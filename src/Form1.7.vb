@@ -544,8 +544,8 @@ Partial Public Class Form1
             sw.Close()
         End If
 
-        ' Keeps only the text after the last backslash, e.g. dir\a.csv gives a.csv.
-        ik = InStrRev(SaveFileDialog2.FileName, "\")
+        ' Keeps only the text after the last backslash or slash, e.g. dir\a.csv gives a.csv.
+        ik = Math.Max(InStrRev(SaveFileDialog2.FileName, "\"), InStrRev(SaveFileDialog2.FileName, "/"))
         j = Len(SaveFileDialog2.FileName)
         MenoSuboru = Strings.Right(SaveFileDialog2.FileName, j - ik)
         ' Replace changes every "csv" in the full path, not just the extension.
@@ -607,8 +607,7 @@ Partial Public Class Form1
 
         'Funkcia uloz graf obrazu
         If SaveFileDialog1.ShowDialog() = System.Windows.Forms.DialogResult.OK Then
-            ' The one-argument Save does not choose the image format from the file extension.
-            PictureBox1.Image.Save(SaveFileDialog1.FileName)
+            PictureBox1.Image.Save(SaveFileDialog1.FileName, Imaging.ImageFormat.Jpeg)
         End If
     End Sub
     Private Sub ZoomIn()

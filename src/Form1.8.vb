@@ -286,14 +286,17 @@ Partial Public Class Form1
         Dim smer1 As String
         Dim smer2 As String
 
-        ' Both strings are reversed to match the reversed meno. Only names with a backslash on
-        ' each side are replaced, so "C:\data\old\x.txt" with "old" and "new" gives
-        ' "C:\data\new\x.txt".
-        smer1 = "\" + StrReverse(str1) + "\"
-        smer2 = "\" + StrReverse(str2) + "\"
-
+        ' Both strings are reversed to match the reversed meno. Only names with a backslash or a
+        ' slash on each side are replaced, so "C:\data\old\x.txt" with "old" and "new" gives
+        ' "C:\data\new\x.txt", and "/data\old/x.txt" gives "/data\new/x.txt".
         str3 = StrReverse(meno)
-        str3 = Replace(str3, smer1, smer2)
+        For Each lomitko1 As String In {"\", "/"}
+            For Each lomitko2 As String In {"\", "/"}
+                smer1 = lomitko1 + StrReverse(str1) + lomitko2
+                smer2 = lomitko1 + StrReverse(str2) + lomitko2
+                str3 = Replace(str3, smer1, smer2)
+            Next
+        Next
         meno = StrReverse(str3)
 
     End Sub

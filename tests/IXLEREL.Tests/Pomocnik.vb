@@ -10,7 +10,7 @@ Module Pomocnik
     Private WithEvents Casovac As Timer
 
     Public Function NovyPriecinok() As String
-        Dim d As String = Path.Combine(Path.GetTempPath(), "ixl" & Path.GetRandomFileName())
+        Dim d As String = Path.Combine(Path.GetTempPath(), "ixl" & Path.GetRandomFileName().Replace(".", ""))
         Directory.CreateDirectory(d)
         Return d
     End Function
@@ -28,7 +28,7 @@ Module Pomocnik
             If f.IsLiteral Then Continue For
             If f.FieldType.IsArray Then
                 Dim a As Array = f.GetValue(Nothing)
-                If a.Length < 100000 Then Array.Clear(a, 0, a.Length)
+                Array.Clear(a, 0, a.Length)
             ElseIf f.FieldType.IsValueType Then
                 f.SetValue(Nothing, Activator.CreateInstance(f.FieldType))
             Else
@@ -59,6 +59,11 @@ Module Pomocnik
         If typ Is Nothing Then typ = o.GetType()
         Return typ.GetField(meno, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(o)
     End Function
+
+    ''' <summary>A click on a control that has no PerformClick, such as a label.</summary>
+    Public Sub Klikni(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
 
     ''' <summary>Lets the program run its messages for a while, as it does between a user's clicks.</summary>
     Public Sub Pockaj(ByVal ms As Integer)
