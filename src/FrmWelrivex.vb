@@ -116,6 +116,7 @@ Public Class frmWelrivex
             End If
 
             Do
+                If PrebiehaKomunikacia = False Then Exit Sub
                 If networkStream.Read(Sprava, 0, DlzOdp) = DlzOdp Then
                     SpracujSpravu()
                 Else
@@ -191,6 +192,7 @@ Public Class frmWelrivex
             CitSub = 1
             NetworkSumaAWrite(35)
             Do
+                If PrebiehaKomunikacia = False Then Exit Sub
                 networkStream.Read(Sprava, 0, DlzOdp)
                 SpracujSpravu()
                 System.Windows.Forms.Application.DoEvents()
@@ -246,6 +248,7 @@ Public Class frmWelrivex
                 lblPriebehMeno.Text = TextCH(65) & MenoSuboruPS & "     (" & (IndexSelFiles + 1).ToString & "/" & PocetSelFiles.ToString & ")"
             End If
 
+            If PrebiehaKomunikacia = False Then Exit Sub
             networkStream.Read(Sprava, 0, DlzOdp)
             SpracujSpravu()
             System.Windows.Forms.Application.DoEvents()
@@ -275,6 +278,7 @@ Public Class frmWelrivex
                 Else
                     lblPriebehMeno.Text = TextCH(65) & MenoSuboruDBX & "     (" & (IndexSelFiles + 1).ToString & "/" & PocetSelFiles.ToString & ")"
                 End If
+                If PrebiehaKomunikacia = False Then Exit Sub
                 networkStream.Read(Sprava, 0, DlzOdp)
                 SpracujSpravu()
                 System.Windows.Forms.Application.DoEvents()
@@ -312,6 +316,7 @@ Public Class frmWelrivex
                 SpracujSpravu()
             End If
 
+            If PrebiehaKomunikacia = False Then Exit Sub
             networkStream.Read(Sprava, 0, DlzOdp)
             SpracujSpravu()
             System.Windows.Forms.Application.DoEvents()
@@ -394,12 +399,14 @@ Public Class frmWelrivex
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(500)
             lblPriebehMeno.Text = TextCH(65) & MenoSuboruPS & "     (" & (IndexSelFiles + 1).ToString & "/" & PocetSelFiles.ToString & ")"
+            If PrebiehaKomunikacia = False Then Exit Sub
             networkStream.Read(Sprava, 0, DlzOdp)
             SpracujSpravu()
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(500)
 
             Do
+                If PrebiehaKomunikacia = False Then Exit Sub
                 pocesum = tcpClient.Available
                 i = 100 * pocesum / WelrivexSubDlz
 
@@ -667,7 +674,7 @@ Public Class frmWelrivex
     End Sub
 
     Private Function CestaVPriecinku(ByVal priecinok As String, ByVal meno As String) As String
-        Dim zaklad As String = System.IO.Path.GetFullPath(pracDir & priecinok).TrimEnd("\"c) & "\"
+        Dim zaklad As String = System.IO.Path.GetFullPath(pracDir & priecinok).TrimEnd("\"c, "/"c) & System.IO.Path.DirectorySeparatorChar
         Dim cesta As String = System.IO.Path.GetFullPath(System.IO.Path.Combine(zaklad, meno))
         If Not cesta.StartsWith(zaklad, StringComparison.OrdinalIgnoreCase) Then
             Throw New System.IO.IOException("Invalid file name: " & meno)
@@ -819,10 +826,10 @@ Public Class frmWelrivex
                     OutBuf(0) = 2
                     OutBuf(1) = 49
                     DlzOdp = 35
-                    SerialPort1.ReceivedBytesThreshold = DlzOdp
                     If Ethernet Then
                         NetworkSumaAWrite(3)
                     Else
+                        SerialPort1.ReceivedBytesThreshold = DlzOdp
                         SerialPort1SumaAWrite(3)
                     End If
 
@@ -861,10 +868,10 @@ Public Class frmWelrivex
                     OutBuf(0) = 2
                     OutBuf(1) = 65
                     DlzOdp = 35
-                    SerialPort1.ReceivedBytesThreshold = DlzOdp
                     If Ethernet Then
                         NetworkSumaAWrite(3)
                     Else
+                        SerialPort1.ReceivedBytesThreshold = DlzOdp
                         SerialPort1SumaAWrite(3)
                     End If
                 Case 49 ' $31 1 dba
@@ -897,14 +904,12 @@ Public Class frmWelrivex
                     OutBuf(0) = 2
                     OutBuf(1) = 49
                     DlzOdp = 35
-                    SerialPort1.ReceivedBytesThreshold = DlzOdp
                     If Ethernet Then
                         NetworkSumaAWrite(3)
                     Else
+                        SerialPort1.ReceivedBytesThreshold = DlzOdp
                         SerialPort1SumaAWrite(3)
                     End If
-
-                    PocetSelFiles = PocetSelFiles + 1
 
                 Case 65 ' $41 A bmp ++
                     If Sprava(2) = 0 Then
@@ -937,10 +942,10 @@ Public Class frmWelrivex
                     OutBuf(0) = 2
                     OutBuf(1) = 65
                     DlzOdp = 35
-                    SerialPort1.ReceivedBytesThreshold = DlzOdp
                     If Ethernet Then
                         NetworkSumaAWrite(3)
                     Else
+                        SerialPort1.ReceivedBytesThreshold = DlzOdp
                         SerialPort1SumaAWrite(3)
                     End If
                 Case 50 ' $32 2 dba
@@ -1387,10 +1392,10 @@ Public Class frmWelrivex
                                 Meno2OutBuf(MenoSuboruPS)
                                 DlzOdp = 4
                                 pocblokvdat = 0
-                                SerialPort1.ReceivedBytesThreshold = DlzOdp
                                 If Ethernet Then
                                     NetworkSumaAWrite(35)
                                 Else
+                                    SerialPort1.ReceivedBytesThreshold = DlzOdp
                                     SerialPort1SumaAWrite(35)
                                 End If
                             Else
@@ -1403,11 +1408,11 @@ Public Class frmWelrivex
                             OutBuf(3) = CByte((pocblokvdat * 32) \ 256)
                             OutBuf(4) = 0
                             OutBuf(5) = 0
-                            SerialPort1.ReceivedBytesThreshold = DlzOdp
                             If Ethernet Then
                                 DlzOdp = 2097152
                                 NetworkSumaAWrite(7)
                             Else
+                                SerialPort1.ReceivedBytesThreshold = DlzOdp
                                 DlzOdp = 1027
                                 SerialPort1SumaAWrite(7)
                             End If

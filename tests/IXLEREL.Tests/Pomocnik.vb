@@ -37,7 +37,11 @@ Module Pomocnik
         Next
         Spravy.Clear()
         Odpovede.Clear()
-        If Casovac Is Nothing Then Casovac = New Timer With {.Interval = 50}
+        If Casovac Is Nothing Then
+            Casovac = New Timer With {.Interval = 50}
+            ' An exception that leaves an event handler is a crash for the user; a test sees it here.
+            AddHandler Application.ThreadException, Sub(s, e) Spravy.Add(e.Exception.ToString())
+        End If
         Casovac.Start()
         Directory.SetCurrentDirectory(priecinok)
         Global.IXLEREL.My.MyProject.Forms.Form1.Show()
@@ -63,6 +67,16 @@ Module Pomocnik
     ''' <summary>A click on a control that has no PerformClick, such as a label.</summary>
     Public Sub Klikni(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>Clicks the button once, after ms, while the program runs its messages.</summary>
+    Public Sub KlikniPo(ByVal ms As Integer, ByVal tlacidlo As Button)
+        Dim t As New Timer With {.Interval = ms}
+        AddHandler t.Tick, Sub()
+                               t.Stop()
+                               tlacidlo.PerformClick()
+                           End Sub
+        t.Start()
     End Sub
 
     ''' <summary>Lets the program run its messages for a while, as it does between a user's clicks.</summary>
