@@ -963,6 +963,14 @@ Partial Public Class Form1
         MenoHelp = "pomoc6.rtf"
         frmHelp.Show()
     End Sub
+    Private Sub TlačProtokolovToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cms47.Click
+        MenoHelp = "pomoc7.rtf"
+        frmHelp.Show()
+    End Sub
+    Private Sub NastaveniaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cms48.Click
+        MenoHelp = "pomoc8.rtf"
+        frmHelp.Show()
+    End Sub
 
     Private Sub btnJazyk_Click(sender As Object, e As EventArgs) Handles btnJazyk.Click
         Dim stream() As Byte = New Byte(1) {}

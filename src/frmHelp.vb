@@ -12,8 +12,9 @@ Public Class frmHelp
         Me.Hide()
     End Sub
     Private Sub frmHelp_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
-        ' Runs on hide as well as show, so each opening reloads the file at zoom 1.
-        rtbHelp.LoadFile(MenoHelp)
+        ' Runs on hide as well as show, so each opening reloads the file at zoom 1. The help files
+        ' lie in the program's folder, not in the working folder.
+        rtbHelp.LoadFile(aplikDir & "\" & MenoHelp)
         rtbHelp.ZoomFactor = 1
     End Sub
     Private Sub btnPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlus.Click
