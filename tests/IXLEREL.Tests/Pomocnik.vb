@@ -49,9 +49,12 @@ Module Pomocnik
         Return Global.IXLEREL.My.MyProject.Forms.Form1
     End Function
 
-    ''' <summary>The next file dialog of this kind gets this path and its Open or Save button.</summary>
-    Public Sub OdpovedzSubor(ByVal dialog As FileDialog, ByVal cesta As String)
-        Odpovede.Enqueue(New KeyValuePair(Of FileDialog, String)(dialog, cesta))
+    ''' <summary>
+    ''' The next time this dialog opens, a file dialog gets this path and its Open or Save button,
+    ''' another dialog (print) its OK.
+    ''' </summary>
+    Public Sub OdpovedzSubor(ByVal dialog As CommonDialog, Optional ByVal cesta As String = Nothing)
+        Odpovede.Enqueue(New KeyValuePair(Of CommonDialog, String)(dialog, cesta))
     End Sub
 
     ''' <summary>The next message box is answered with this button; without one it gets OK.</summary>
@@ -98,12 +101,16 @@ Module Pomocnik
                 Else
                     f.DialogResult = DialogResult.OK
                 End If
-            ElseIf Odpovede.Count > 0 AndAlso TypeOf Odpovede.Peek() Is KeyValuePair(Of FileDialog, String) Then
-                Dim p As KeyValuePair(Of FileDialog, String) = Odpovede.Peek()
+            ElseIf Odpovede.Count > 0 AndAlso TypeOf Odpovede.Peek() Is KeyValuePair(Of CommonDialog, String) Then
+                Dim p As KeyValuePair(Of CommonDialog, String) = Odpovede.Peek()
                 If Pole(p.Key, "form", GetType(CommonDialog)) Is f Then
                     Odpovede.Dequeue()
-                    Pole(p.Key, "fileNameComboBox", GetType(FileDialog)).Text = p.Value
-                    Pole(p.Key, "openSaveButton", GetType(FileDialog)).PerformClick()
+                    If TypeOf p.Key Is FileDialog Then
+                        Pole(p.Key, "fileNameComboBox", GetType(FileDialog)).Text = p.Value
+                        Pole(p.Key, "openSaveButton", GetType(FileDialog)).PerformClick()
+                    Else
+                        f.DialogResult = DialogResult.OK
+                    End If
                 End If
             End If
         Next
