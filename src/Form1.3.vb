@@ -289,6 +289,9 @@ Partial Public Class Form1
         zac = 0
         kon = PV - 1
         JeCasCiara = False
+        ' The drawing ranges follow, so a redraw before the caller's own NastavKOdDo divides by a
+        ' real range.
+        NastavKOdDo()
 
     End Sub
 

@@ -1,17 +1,5 @@
 ''' <summary>Files on disk: open .dba and .csv, join, export, the image and the .def on closing.</summary>
 Public Class FileTests
-    Private Const MENO As String = "ixlr_202612151030"
-
-    Private Function OtvorDBA(ByVal dbx As Boolean) As Form1
-        Dim d As String = NovyPriecinok()
-        Nastavenia(d, dbx)
-        ZapisLogger(d, MENO, 40)
-        Dim f As Form1 = Spusti(d)
-        OdpovedzSubor(f.OpenFileDialog2, Path.Combine(d, "dbf", MENO & ".dba"))
-        f.cms21.PerformClick()
-        Return f
-    End Function
-
     Private Function OtvorCSV(ByVal f As Form1, ByVal cesta As String) As Form1
         OdpovedzSubor(f.OpenFileDialog1, cesta)
         f.cms22.PerformClick()

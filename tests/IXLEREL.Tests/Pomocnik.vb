@@ -72,6 +72,17 @@ Module Pomocnik
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
+    ''' <summary>A key as it reaches the main window (ProcessCmdKey).</summary>
+    Public Sub Kluc(ByVal f As Form, ByVal k As Keys)
+        GetType(Form1).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New Message(), k})
+    End Sub
+
+    ''' <summary>A click in the graph with the mouse at screen point x, y, which the click handler reads.</summary>
+    Public Sub KlikniDoGrafu(ByVal f As Form1, ByVal x As Integer, ByVal y As Integer)
+        Cursor.Position = New Point(x, y)
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+    End Sub
+
     ''' <summary>Clicks the button once, after ms, while the program runs its messages.</summary>
     Public Sub KlikniPo(ByVal ms As Integer, ByVal tlacidlo As Button)
         Dim t As New Timer With {.Interval = ms}

@@ -54,6 +54,17 @@ Module Subory
         File.WriteAllBytes(Path.Combine(d, "welrivexPar", meno & ".dat"), ParametreDAT())
     End Sub
 
+    ''' <summary>Starts the program on a working folder with a 40-record .dba and opens it (cms21).</summary>
+    Public Function OtvorDBA(ByVal dbx As Boolean) As Form1
+        Dim d As String = NovyPriecinok()
+        Nastavenia(d, dbx)
+        ZapisLogger(d, "ixlr_202612151030", 40)
+        Dim f As Form1 = Spusti(d)
+        OdpovedzSubor(f.OpenFileDialog2, Path.Combine(d, "dbf", "ixlr_202612151030.dba"))
+        f.cms21.PerformClick()
+        Return f
+    End Function
+
     ''' <summary>
     ''' A .csv log of n rows a minute apart from 15.12.2026 8:00: input i of row j is 15 + (j + i)
     ''' mod 11, so every input spans 15 to 25; inputs on in every third row, outputs off.
