@@ -127,11 +127,14 @@ Public Class LoggerTests
         For Each s As String In Directory.GetFiles(Path.Combine(d, "dbf"))
             File.Delete(s)
         Next
-        KlikniPo(300, Global.IXLEREL.My.MyProject.Forms.frmZal.btnKon)
-        f.cms33.PerformClick()
-        Assert.False(File.Exists(Path.Combine(d, "Time.bck")))
-        Assert.True(Directory.GetFiles(Path.Combine(d, "dbf")).Length < 3)
-        Assert.False(Zalohovanie Or Global.IXLEREL.My.MyProject.Forms.frmZal.Visible)
+        Dim zal As frmZal = Global.IXLEREL.My.MyProject.Forms.frmZal
+        For Each zrus As Action In New Action() {AddressOf zal.btnKon.PerformClick, AddressOf zal.Close}
+            UrobPo(300, zrus)
+            f.cms33.PerformClick()
+            Assert.False(File.Exists(Path.Combine(d, "Time.bck")))
+            Assert.True(Directory.GetFiles(Path.Combine(d, "dbf")).Length < 3)
+            Assert.False(Zalohovanie Or zal.Visible Or zal.IsDisposed)
+        Next
     End Sub
 
     <Fact>
@@ -153,7 +156,7 @@ Public Class LoggerTests
         f.cms31.PerformClick()
         File.Delete(Path.Combine(z, "ixlr-202612151030.dba"))
         Okno.ListView1.Items(0).Selected = True
-        KlikniPo(1500, Okno.btnKon)
+        UrobPo(1500, AddressOf Okno.btnKon.PerformClick)
         Okno.btnOpen.PerformClick()
         Assert.Equal({TextCH(72) & "ixlr-202612151030.dba"}, Spravy)
         Assert.False(Okno.Visible)

@@ -83,12 +83,12 @@ Module Pomocnik
         GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
     End Sub
 
-    ''' <summary>Clicks the button once, after ms, while the program runs its messages.</summary>
-    Public Sub KlikniPo(ByVal ms As Integer, ByVal tlacidlo As Button)
+    ''' <summary>Does what a user does once, after ms, while the program runs its messages.</summary>
+    Public Sub UrobPo(ByVal ms As Integer, ByVal akcia As Action)
         Dim t As New Timer With {.Interval = ms}
         AddHandler t.Tick, Sub()
                                t.Stop()
-                               tlacidlo.PerformClick()
+                               akcia()
                            End Sub
         t.Start()
     End Sub
