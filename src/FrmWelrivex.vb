@@ -190,13 +190,15 @@ Public Class frmWelrivex
             OutBuf(1) = akcia
             DlzOdp = 4
             CitSub = 1
+            ' Povolbtn sets semafor when the logger refuses a file or the last one is deleted.
+            semafor = False
             NetworkSumaAWrite(35)
             Do
                 If PrebiehaKomunikacia = False Then Exit Sub
                 networkStream.Read(Sprava, 0, DlzOdp)
                 SpracujSpravu()
                 System.Windows.Forms.Application.DoEvents()
-            Loop Until PocetSelFiles - IndexSelFiles = 0
+            Loop Until PocetSelFiles - IndexSelFiles = 0 Or semafor
 
         End If
     End Sub

@@ -160,6 +160,12 @@ Public Class LoggerTests
         Okno.btnOpen.PerformClick()
         Assert.Equal({TextCH(72) & "ixlr-202612151030.dba"}, Spravy)
         Assert.False(Okno.Visible)
+        f.cms32.PerformClick()
+        File.Delete(Path.Combine(z, "ixlr-20261216090010.bmp"))
+        Okno.ListView1.Items(1).Selected = True
+        Okno.btnDel.PerformClick()
+        Assert.Equal(TextCH(72) & "ixlr-20261216090010.bmp", Spravy.Last())
+        Assert.True(Okno.btnDel.Enabled)
 
         Dim zly As New TcpListener(IPAddress.Loopback, 0)
         zly.Start()
