@@ -54,21 +54,20 @@ Public Class ReportTests
                      data.Select(Function(r) String.Join(vbTab, r.Split(ChrW(9)).Take(2))))
     End Sub
 
-    Private Shared Function NovyPDF(ByVal pred As String()) As String
-        Dim priecinok As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        For i As Integer = 1 To 100
-            Pockaj(200)
-            If Directory.Exists(priecinok) Then
-                Dim nove() As String = Directory.GetFiles(priecinok, "*.pdf").Except(pred).ToArray()
-                If nove.Length > 0 Then Return nove(0)
-            End If
-        Next
-        Return Nothing
-    End Function
-
+    ''' <summary>The PDFs the cups-pdf printer has written into ~/PDF.</summary>
     Private Shared Function PDFky() As String()
         Dim priecinok As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
         Return If(Directory.Exists(priecinok), Directory.GetFiles(priecinok, "*.pdf"), New String() {})
+    End Function
+
+    ''' <summary>Waits up to 20 s for a PDF that was not there before.</summary>
+    Private Shared Function NovyPDF(ByVal pred As String()) As String
+        For i As Integer = 1 To 100
+            Pockaj(200)
+            Dim nove() As String = PDFky().Except(pred).ToArray()
+            If nove.Length > 0 Then Return nove(0)
+        Next
+        Return Nothing
     End Function
 
     <Fact>
