@@ -18,16 +18,12 @@ Public Class frmGNRSetup
         Next
     End Sub
 
-    Private Function Volby() As Object()
-        Return New Object() {rbEth, rb232, cbDBX, cbArch, rbA1, rbA2, rbA3, rbA4, rbA5, rbR1, rbR2, rbR3, rbR4, rbR5}
-    End Function
-
     Private Sub frmGNRSetup_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         If Not Visible Then Exit Sub
         NovyPort = COMMport
         NovyBaud = COMMbaud
         Zaloha.Clear()
-        For Each volba As Object In Volby()
+        For Each volba As Object In New Object() {rbEth, rb232, cbDBX, cbArch, rbA1, rbA2, rbA3, rbA4, rbA5, rbR1, rbR2, rbR3, rbR4, rbR5}
             Zaloha(volba) = volba.Checked
         Next
     End Sub
