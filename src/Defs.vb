@@ -64,7 +64,7 @@ Module Defs
     Public ZobrazEvent As Boolean  'obrazuje sparavu pre modul DFS1000
     Public kanF7 As Integer      'cislo F-ovho relatka
     Public podmF7 As Integer     'ci je to signalizacia obnovy losu alebo vypadku mereneho vodica
-    Public HodnotaPodmienky As Integer   'odstranovanie gornych 2 bitov, lebo ide len o 6 bitov
+    Public HodnotaPodmienky As Single   'odstranovanie gornych 2 bitov, lebo ide len o 6 bitov
 
     Public COMMport As String
     Public COMMbaud As Integer

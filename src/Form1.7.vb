@@ -252,9 +252,9 @@ Partial Public Class Form1
             Case Keys.F8
                 ZobAlarm()
             Case Keys.F7
-                ' Any nonzero kanF7 enables repeating the search. The search starts one sample
-                ' after the time line, and kanF7 - 1 is passed on.
-                If kanF7 Then
+                ' A condition search on A1-A6 (kanF7 1 to 6) is repeated. The search starts one
+                ' sample after the time line, and kanF7 - 1 is passed on.
+                If kanF7 >= 1 And kanF7 <= 6 Then
                     frmFind.AnaP(IndexCasCiara + 1, kanF7 - 1, podmF7)
                     Kresli()
                 End If
@@ -674,10 +674,10 @@ Partial Public Class Form1
     End Sub
     Private Sub ZoomAll()
         If MerCas = 3 Then        'Ak je funkcia merania času, zoomovar sa na nameraný interval
-            ' Shows the measured interval with one sample of margin on each side and ends the
-            ' measurement.
-            zac = XmcZ - 1
-            kon = XmcK + 1
+            ' Shows the measured interval with one sample of margin on each side where there is
+            ' one, and ends the measurement.
+            zac = Math.Max(XmcZ - 1, 0)
+            kon = Math.Min(XmcK + 1, PV - 1)
 
             MerCas = 0                'Vypne sa merenie času
             Kresli()

@@ -57,6 +57,16 @@ Public Class GraphTests
         Assert.Equal({9, 31}, {XmcZ, XmcK})
         Kluc(f, Keys.F4)
         Assert.Equal({8, 32, 0}, {zac, kon, MerCas})
+
+        For Each meranie As Integer() In {New Integer() {0, 20, 0, 21}, New Integer() {20, 39, 19, 39}}
+            f.btnZA.PerformClick()
+            f.btnT.PerformClick()
+            KlikniDoGrafu(f, XZaznamu(meranie(0)), 300)
+            KlikniDoGrafu(f, XZaznamu(meranie(1)), 300)
+            Kluc(f, Keys.F4)
+            Assert.Equal({meranie(2), meranie(3)}, {zac, kon})
+        Next
+        Assert.Empty(Spravy)
     End Sub
 
     <Fact>
@@ -143,6 +153,8 @@ Public Class GraphTests
         n.dtp1.Value = #12/15/2026 10:45:00 AM#
         n.btnNajdi.PerformClick()
         Assert.Equal(15, IndexCasCiara)
+        Kluc(f, Keys.F7)
+        Assert.Equal(15, IndexCasCiara)
         f.btnP.PerformClick()
         n.rbK8.Checked = True
         n.nudV1.Value = 7
@@ -157,6 +169,16 @@ Public Class GraphTests
         n.btnNajdi.PerformClick()
         Assert.Equal({TextCH(52)}, Spravy)
         Assert.Equal(6, IndexCasCiara)
+
+        ' A .csv limit keeps its decimals: A1 runs 15, 16, ... 25, so "> 20,6" stops at 21.
+        File.WriteAllLines(Path.Combine(aplikDir, "dbf", "log.csv"), RiadkyCSV(30))
+        OdpovedzSubor(f.OpenFileDialog1, Path.Combine(aplikDir, "dbf", "log.csv"))
+        f.cms22.PerformClick()
+        f.btnP.PerformClick()
+        n.nudP1.Value = 20.6D
+        n.btnNajdi.PerformClick()
+        Assert.Equal(6, IndexCasCiara)
+        Assert.Equal({TextCH(52)}, Spravy)
     End Sub
 
     <Fact>
