@@ -1,11 +1,5 @@
 ''' <summary>Files on disk: open .dba and .csv, join, export, the image and the .def on closing.</summary>
 Public Class FileTests
-    Private Function OtvorCSV(ByVal f As Form1, ByVal cesta As String) As Form1
-        OdpovedzSubor(f.OpenFileDialog1, cesta)
-        f.cms22.PerformClick()
-        Return f
-    End Function
-
     <Fact>
     Public Sub OpenDbaReadsItsRecordsDbxAndDatAndDrawsTheGraph()
         Dim f As Form1 = OtvorDBA(True)

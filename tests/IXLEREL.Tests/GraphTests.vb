@@ -172,8 +172,7 @@ Public Class GraphTests
 
         ' A .csv limit keeps its decimals: A1 runs 15, 16, ... 25, so "> 20,6" stops at 21.
         File.WriteAllLines(Path.Combine(aplikDir, "dbf", "log.csv"), RiadkyCSV(30))
-        OdpovedzSubor(f.OpenFileDialog1, Path.Combine(aplikDir, "dbf", "log.csv"))
-        f.cms22.PerformClick()
+        OtvorCSV(f, Path.Combine(aplikDir, "dbf", "log.csv"))
         f.btnP.PerformClick()
         n.nudP1.Value = 20.6D
         n.btnNajdi.PerformClick()

@@ -65,6 +65,13 @@ Module Subory
         Return f
     End Function
 
+    ''' <summary>Opens the .csv at cesta in the running program f (cms22).</summary>
+    Public Function OtvorCSV(ByVal f As Form1, ByVal cesta As String) As Form1
+        OdpovedzSubor(f.OpenFileDialog1, cesta)
+        f.cms22.PerformClick()
+        Return f
+    End Function
+
     ''' <summary>
     ''' A .csv log of n rows a minute apart from 15.12.2026 8:00: input i of row j is 15 + (j + i)
     ''' mod 11, so every input spans 15 to 25; inputs on in every third row, outputs off.
