@@ -50,9 +50,9 @@ Partial Public Class Form1
         fs.Close()
 
         If UkladatAjDBX Then
-            ' Replace changes every '.' in the path, so "set.cfg" becomes "setx.cfg", and a dot in
-            ' a folder name gets an "x" too.
-            newpolohaDBX = Replace(mds, ".", "x.")
+            ' The "x" goes before the file's extension only, so "set.cfg" becomes "setx.cfg" and a
+            ' dot in a folder name stays as it is.
+            newpolohaDBX = Path.ChangeExtension(mds, Nothing) & "x" & Path.GetExtension(mds)
             fs = My.Computer.FileSystem.OpenTextFileWriter(newpolohaDBX, False)
             ' Channels 6 to 11 go only to the second file, so every channel array needs at least
             ' 12 entries.

@@ -377,13 +377,22 @@ Partial Public Class Form1
                 End If
 
 
+                ' The parameter file is looked for before anything is loaded, so a .dba without
+                ' it leaves the data shown as it was. The extension is swapped whatever its case.
+                Dim sub2 As String
+                sub2 = Path.ChangeExtension(OpenFileDialog2.FileName, ".dat")
+                VymenDIR(sub2, "dbf", "welrivexPar")
+                If Not My.Computer.FileSystem.FileExists(sub2) Then
+                    MsgBox(TextCH(155) & sub2)
+                    Exit Sub
+                End If
+
                 frmWelrivex.NacitajDBA(bufdba, PCSubDlz)
                 ' PV is set after NacitajDBA and before NastavABAC, which uses it for kon.
                 PV = PCSubDlz
 
                 Dim subordbx As String
-                ' Replace changes every ".dba" in the whole path and is case-sensitive.
-                subordbx = Replace(OpenFileDialog2.FileName, ".dba", ".dbx")
+                subordbx = Path.ChangeExtension(OpenFileDialog2.FileName, ".dbx")
                 VymenDIR(subordbx, "dbf", "dbxf")
 
                 ' The .dbx is loaded only when it exists and the setup option asks for it.
@@ -399,9 +408,6 @@ Partial Public Class Form1
                     UkladatAjDBX = False
                 End If
 
-                Dim sub2 As String
-                sub2 = Replace(OpenFileDialog2.FileName, ".dba", ".dat")
-                VymenDIR(sub2, "dbf", "welrivexPar")
                 fs = System.IO.File.Open(sub2, FileMode.Open)                           'CITANIE .DAT
                 ' This discards the .dba bytes, which NacitajDBA has already consumed. The
                 ' parameter file is read as a fixed 11200-byte block.

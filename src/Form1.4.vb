@@ -29,10 +29,10 @@ Partial Public Class Form1
             pos1 = Math.Max(InStrRev(FileZdroj, "\"), InStrRev(FileZdroj, "/"))
             dlzka = Len(FileZdroj)
             MenoSuboru = Strings.Right(FileZdroj, dlzka - pos1)
-            ' Only a lowercase ".csv" is swapped, and every occurrence in the path is changed.
-            mds = Replace(FileZdroj, ".csv", ".def")
-            ' mds is read back after this call, when the main and extended .def paths are built.
-            VymenDIR(mds, "dbf", "welrivexPar")
+            ' The extension is swapped whatever its case. mds takes this path only once the log has
+            ' loaded, so a log that is rejected or broken leaves mds with the file loaded last time.
+            FileDef = IO.Path.ChangeExtension(FileZdroj, ".def")
+            VymenDIR(FileDef, "dbf", "welrivexPar")
             ' The loops below only ever raise Max and lower Min, so this call must come before
             ' them.
             InitMinMax()
@@ -44,9 +44,9 @@ Partial Public Class Form1
                 parser.SetDelimiters(";")
                 row = 0
                 ' Each record fills one slot of cas, AInp, DInp, DOut and Udalost at index row. A
-                ' malformed record is reported and skipped, but row still advances, so its slot
-                ' keeps whatever it held before and still counts toward PV. Row has no upper bound
-                ' here; an index outside the arrays falls into the generic catch below.
+                ' malformed record is reported and skipped, and row does not advance, so the next
+                ' record takes its slot. Row has no upper bound here; an index outside the arrays
+                ' falls into the generic catch below.
                 While Not parser.EndOfData
                     i = 0
                     Try
@@ -77,8 +77,9 @@ Partial Public Class Form1
                         Next
                     Catch ex As Microsoft.VisualBasic.FileIO.MalformedLineException
                         ' The malformed line is reported and reading carries on with the next
-                        ' record.
+                        ' record in the same slot.
                         MsgBox(TextCH(35) & ex.Message & TextCH(36))
+                        Continue While
                     Catch ex As Exception
                         MsgBox(TextCH(38))
                         Cursor = Cursors.Default
@@ -87,16 +88,17 @@ Partial Public Class Form1
                     row += 1
                 End While
             End Using
-            ' PV counts every record, including malformed ones that were skipped.
+            ' PV counts the records read, not the malformed ones that were skipped.
             PV = row
 
-            ' Zero or one record is rejected. By this point MenoSuboru and mds already refer to
-            ' the new file.
+            ' Zero or one record is rejected. By this point MenoSuboru already refers to the new
+            ' file, mds still to the last one.
             If PV <= 1 Then
                 MsgBox(TextCH(37))
                 Cursor = Cursors.Default
             Else
-                FileDef = mds
+                ' mds is read back below, when the extended .def path is built.
+                mds = FileDef
                 If My.Computer.FileSystem.FileExists(FileDef) Then
                     Using parser As TextFieldParser = New TextFieldParser(FileDef)
                         parser.TextFieldType = FieldType.Delimited
@@ -435,10 +437,10 @@ Partial Public Class Form1
                 End If
 
                 If frmGNRSetup.cbDBX.Checked Then
-                    ' Every "." in the path gets an "x" before it, so C:\log\a.def becomes
-                    ' C:\log\ax.def, and a dot in a folder name is changed too.
-                    FileDef = Replace(mds, ".", "x.")
-                    FileZdroj = Replace(OpenFileDialog1.FileName, ".", "x.")
+                    ' The "x" goes before the extension only, so C:\log\a.def becomes C:\log\ax.def,
+                    ' and a dot in a folder name stays as it is.
+                    FileDef = IO.Path.ChangeExtension(mds, Nothing) & "x" & IO.Path.GetExtension(mds)
+                    FileZdroj = IO.Path.ChangeExtension(OpenFileDialog1.FileName, Nothing) & "x" & IO.Path.GetExtension(OpenFileDialog1.FileName)
                     ' Only the extended data path passes through VymenDIR here; FileDef is built
                     ' from mds as it already stands.
                     VymenDIR(FileZdroj, "dbf", "dbxf")

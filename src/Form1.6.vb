@@ -189,7 +189,7 @@ Partial Public Class Form1
 
         Dim Pocet As Integer
         ' Number of points actually plotted, shown beside the window duration.
-        Pocet = CInt(kon - zac) / krok + 1
+        Pocet = (kon - zac) \ krok + 1
         PalCas = cas(kon) - cas(zac)
         xg.DrawString(PalCas.ToString + " (" + Pocet.ToString + ")", New Font("Arial", 8), New SolidBrush(Color.Black), 1240, 3)
 
@@ -607,7 +607,10 @@ Partial Public Class Form1
             xg.DrawLine(RamLinia, PosunX_Begin + DlzkaAlignbaru, 8, PosunX_Begin + DlzkaAlignbaru, 12)
         End If
 
+        ' The picture drawn last time is let go once the new one is shown.
+        Dim stary As Image = PictureBox1.Image
         PictureBox1.Image = bmp
+        If stary IsNot Nothing Then stary.Dispose()
 
     End Sub
 

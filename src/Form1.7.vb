@@ -69,10 +69,10 @@ Partial Public Class Form1
         If ZdrojDat = 0 Then Exit Sub
 
         Dim x, y As Integer
-        ' The position comes from MousePosition in screen coordinates, not from e, and is shifted
-        ' by fixed offsets before it is mapped to a sample.
-        x = MousePosition.X - 10 - 1
-        y = MousePosition.Y - 40 - 1
+        ' The position comes from e, in the picture box's own coordinates, wherever the window
+        ' stands, and is shifted by one pixel before it is mapped to a sample.
+        x = e.X - 1
+        y = e.Y - 1
 
         IndexKurzor = VypocitajIndex(x)
 
@@ -450,8 +450,8 @@ Partial Public Class Form1
             End If
             k = pvCas
         Next
-        ' A click right of the last plotted sample yields 0, the first sample of the record.
-        Return 0
+        ' A click right of the last plotted sample yields that sample, the last one the loop took.
+        Return ps - krok
     End Function
 
     'Spustenie z hlavného menu
@@ -542,14 +542,18 @@ Partial Public Class Form1
 
             Next
             sw.Close()
+        Else
+            ' A cancelled dialog writes neither the settings nor the second file.
+            MenoSuboru = CasS
+            Exit Sub
         End If
 
         ' Keeps only the text after the last backslash or slash, e.g. dir\a.csv gives a.csv.
         ik = Math.Max(InStrRev(SaveFileDialog2.FileName, "\"), InStrRev(SaveFileDialog2.FileName, "/"))
         j = Len(SaveFileDialog2.FileName)
         MenoSuboru = Strings.Right(SaveFileDialog2.FileName, j - ik)
-        ' Replace changes every "csv" in the full path, not just the extension.
-        mds = Replace(SaveFileDialog2.FileName, "csv", "def") 'súbor networx - nastavenie kanálov
+        ' Only the extension is changed, so a folder with "csv" in its name stays as it is.
+        mds = Path.ChangeExtension(SaveFileDialog2.FileName, ".def") 'súbor networx - nastavenie kanálov
         VymenDIR(mds, "dbf", "welrivexPar")
 
         ' ZapisSubor sees the exported range as 0 to kon2 - zac2.

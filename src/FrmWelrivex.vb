@@ -4,7 +4,8 @@ Public Class frmWelrivex
     End Sub
 
     Private Sub Me_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        ' Only the user's close is turned into hiding; the system's closes go on.
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Ukonc()
     End Sub
 
@@ -114,6 +115,8 @@ Public Class frmWelrivex
             Else
                 chyba = 1
             End If
+            ' With no file on the logger the first answer ends the list, and nothing more comes.
+            If PocSub = 0 Then Povolbtn() : Exit Sub
 
             Do
                 If PrebiehaKomunikacia = False Then Exit Sub
@@ -815,7 +818,7 @@ Public Class frmWelrivex
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2)
-                    datum = CDate(datS)
+                    datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm", Globalization.CultureInfo.InvariantCulture)
                     datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
@@ -852,7 +855,7 @@ Public Class frmWelrivex
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2) & ":" & Mid(menoS1, 18, 2)
-                    datum = CDate(datS)
+                    datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
                     datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
@@ -893,7 +896,7 @@ Public Class frmWelrivex
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2)
-                    datum = CDate(datS)
+                    datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm", Globalization.CultureInfo.InvariantCulture)
                     datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
@@ -931,7 +934,7 @@ Public Class frmWelrivex
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2) & ":" & Mid(menoS1, 18, 2)
-                    datum = CDate(datS)
+                    datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
                     datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
@@ -1036,6 +1039,7 @@ Public Class frmWelrivex
                         OutBuf(0) = 2
                         OutBuf(1) = 69
                         RecNum = 0
+                        pocblokvdat = 0
                         Dim jSd As Integer
                         If Ethernet Then
                             jSd = (WelrivexSubDlz \ 32) + 1 ' ostáva nula pri celistveho delenia
@@ -1388,6 +1392,8 @@ Public Class frmWelrivex
                             IndexSelFiles = IndexSelFiles + 1
                             If PocetSelFiles - IndexSelFiles <> 0 Then
                                 WelrivexSubDlz = SelFiles(IndexSelFiles, 1)
+                                ' The next file gets a buffer for its own size, as the first did.
+                                ReDim bufnadat(WelrivexSubDlz * 32 - 1)
                                 OutBuf(0) = 2
                                 OutBuf(1) = 66
                                 MenoSuboruPS = SelFiles(IndexSelFiles, 0)

@@ -12,8 +12,8 @@ Module Texty
     ''' </summary>
     Public Sub InitTexty()
 
-        ' Slovak table, indices 0 to 154. Texts ending in a space (33, 34, 35, 60, 64, 65, 72, 73,
-        ' 153, 154) are prefixes that get a value appended, as the serial port and baud labels
+        ' Slovak table, indices 0 to 155. Texts ending in a space (33, 34, 35, 60, 64, 65, 72, 73,
+        ' 153, 154, 155) are prefixes that get a value appended, as the serial port and baud labels
         ' below do. Text 36 starts with a space so it can follow a number written after text 35,
         ' giving e.g. "Riadok 12 je neplatný a bude preskočený."
         TextSlovensky(0) = "PCSAREC - Grafy"
@@ -175,6 +175,7 @@ Module Texty
         TextSlovensky(152) = "Dátum a čas"
         TextSlovensky(153) = "Vytvorené  "
         TextSlovensky(154) = "metóda výberu vzoriek: "
+        TextSlovensky(155) = "Chýba súbor "
 
 
         ' English table, with the same indices and the same leading and trailing spaces as the
@@ -253,7 +254,7 @@ Module Texty
         TextAnglicky(70) = "Size"
         TextAnglicky(71) = "Created"
         TextAnglicky(72) = "IXLEREL - Unknown File "
-        TextAnglicky(73) = "Communication Error"
+        TextAnglicky(73) = "Communication Error "
         TextAnglicky(74) = "IXLEREL - Communication Time-Out"
         TextAnglicky(75) = "PCSAREC - Graph Parameters Setting"
         TextAnglicky(76) = " Analog Input Settings "
@@ -335,6 +336,7 @@ Module Texty
         TextAnglicky(152) = "Date and Time"
         TextAnglicky(153) = "Created  "
         TextAnglicky(154) = "Sample Choice Method: "
+        TextAnglicky(155) = "Missing File "
 
         ' Applied last, so the very first call already shows the language held in Jazyk.
         PrehodTexty()
@@ -351,10 +353,10 @@ Module Texty
         ' previous contents, and the controls below are still set from it.
         Select Case Jazyk
             Case 0  'Slovensky
-                ' The loop runs to 160 although the tables are filled only to 154. TextSlovensky,
+                ' The loop runs to 160 although the tables are filled only to 155. TextSlovensky,
                 ' TextAnglicky and TextCH must therefore all have an upper bound of at least 160,
-                ' or the copy throws IndexOutOfRangeException. Entries 155 to 160 are copied as
-                ' they stand. Texts not put on any control below, such as 35 to 42 or 137 to 154,
+                ' or the copy throws IndexOutOfRangeException. Entries 156 to 160 are copied as
+                ' they stand. Texts not put on any control below, such as 35 to 42 or 137 to 155,
                 ' still switch language, because the whole range is copied.
                 For i = 0 To 160
                     TextCH(i) = TextSlovensky(i)

@@ -103,7 +103,10 @@ Public Class frmGNRSetup
     End Sub
 
     Private Sub Me_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        btnESC_Click(sender, e)
+        ' Only the user's close is turned into Zrušiť; the system's closes go on.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            btnESC_Click(sender, e)
+        End If
     End Sub
 End Class

@@ -1,8 +1,11 @@
 Public Class frmHelp
     Private Sub Me_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Cancelling and hiding keeps this instance for reuse.
-        e.Cancel = True
-        Call Ukonc()
+        ' Cancelling and hiding keeps this instance for reuse, when the user closes it; the
+        ' system's closes go on.
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            Call Ukonc()
+        End If
     End Sub
     Private Sub btnKon_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnKon.Click
         Call Ukonc()
@@ -18,12 +21,14 @@ Public Class frmHelp
         rtbHelp.ZoomFactor = 1
     End Sub
     Private Sub btnPlus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPlus.Click
-        rtbHelp.ZoomFactor *= 1.5
+        ' The zoom stays below 64, the most the control takes.
+        If rtbHelp.ZoomFactor * 1.5 < 64 Then rtbHelp.ZoomFactor *= 1.5
     End Sub
 
     Private Sub btnMinus_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinus.Click
-        ' Not the inverse of 1.5: plus then minus gives 1.05.
-        rtbHelp.ZoomFactor *= 0.7
+        ' Not the inverse of 1.5: plus then minus gives 1.05. The zoom stays above 1/64, the least
+        ' the control takes.
+        If rtbHelp.ZoomFactor * 0.7 > 1 / 64 Then rtbHelp.ZoomFactor *= 0.7
     End Sub
 
     Private Sub btnJedna_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnJedna.Click

@@ -22,10 +22,10 @@ Public Class frmJoinCSV
                 Dim subor1 As IO.FileStream
                 ' Raw bytes of the second file follow the first with nothing added, so a header
                 ' line in the second is kept and a missing final newline in the first fuses two
-                ' rows.
-                subor1 = IO.File.Open(tbJ1.Text, IO.FileMode.Open)
+                ' rows. Both are only read, so a read-only file or the same file twice will do.
+                subor1 = IO.File.OpenRead(tbJ1.Text)
                 dlzka1 = CInt(subor1.Length)
-                subor2 = IO.File.Open(tbJ2.Text, IO.FileMode.Open)
+                subor2 = IO.File.OpenRead(tbJ2.Text)
                 dlzka2 = CInt(subor2.Length)
                 ' Two empty inputs give data(-1), an empty array, and an empty output file.
                 ReDim data(dlzka1 + dlzka2 - 1)
@@ -36,36 +36,35 @@ Public Class frmJoinCSV
                 My.Computer.FileSystem.WriteAllBytes(SaveFileDialog1.FileName, data, False)
                 'def
                 Dim menoDef1 As String
-                ' Replace is case-sensitive and hits every ".csv" in the path: "a.csv" gives
-                ' "a.def", but "a.CSV" stays unchanged.
-                menoDef1 = Replace(tbJ2.Text, ".csv", ".def")
+                ' Only the extension is swapped, whatever its case: "a.csv" and "a.CSV" give "a.def".
+                menoDef1 = IO.Path.ChangeExtension(tbJ2.Text, ".def")
                 Form1.VymenDIR(menoDef1, "dbf", "welrivexPar")
                 Dim menoDef2 As String
-                menoDef2 = Replace(SaveFileDialog1.FileName, ".csv", ".def")
+                menoDef2 = IO.Path.ChangeExtension(SaveFileDialog1.FileName, ".def")
                 Form1.VymenDIR(menoDef2, "dbf", "welrivexPar")
                 ' The definition comes from the second input only; copying is skipped when source
-                ' and target match.
-                If menoDef1 <> menoDef2 Then My.Computer.FileSystem.CopyFile(menoDef1, menoDef2, True)
+                ' and target match or the second input has none.
+                If menoDef1 <> menoDef2 And My.Computer.FileSystem.FileExists(menoDef1) Then My.Computer.FileSystem.CopyFile(menoDef1, menoDef2, True)
                 '.dbxf
                 If frmGNRSetup.cbDBX.Checked Then
                     Dim menoDbxf1 As String
-                    menoDbxf1 = Replace(tbJ1.Text, ".csv", "x.csv")
+                    menoDbxf1 = IO.Path.ChangeExtension(tbJ1.Text, Nothing) & "x" & IO.Path.GetExtension(tbJ1.Text)
                     Form1.VymenDIR(menoDbxf1, "dbf", "dbxf")
                     Dim menoDbxf2 As String
-                    menoDbxf2 = Replace(tbJ2.Text, ".csv", "x.csv")
+                    menoDbxf2 = IO.Path.ChangeExtension(tbJ2.Text, Nothing) & "x" & IO.Path.GetExtension(tbJ2.Text)
                     Form1.VymenDIR(menoDbxf2, "dbf", "dbxf")
                     ' If either extended file is missing, the merge is skipped without a message.
                     If My.Computer.FileSystem.FileExists(menoDbxf1) And My.Computer.FileSystem.FileExists(menoDbxf2) Then
-                        subor1 = IO.File.Open(menoDbxf1, IO.FileMode.Open)
+                        subor1 = IO.File.OpenRead(menoDbxf1)
                         dlzka1 = CInt(subor1.Length)
-                        subor2 = IO.File.Open(menoDbxf2, IO.FileMode.Open)
+                        subor2 = IO.File.OpenRead(menoDbxf2)
                         dlzka2 = CInt(subor2.Length)
                         ReDim data(dlzka1 + dlzka2 - 1)
                         subor1.Read(data, 0, dlzka1)
                         subor1.Close()
                         subor2.Read(data, dlzka1, dlzka2)
                         subor2.Close()
-                        menoDbxf2 = Replace(SaveFileDialog1.FileName, ".csv", "x.csv")
+                        menoDbxf2 = IO.Path.ChangeExtension(SaveFileDialog1.FileName, Nothing) & "x" & IO.Path.GetExtension(SaveFileDialog1.FileName)
                         Form1.VymenDIR(menoDbxf2, "dbf", "dbxf")
                         My.Computer.FileSystem.WriteAllBytes(menoDbxf2, data, False)
                     End If

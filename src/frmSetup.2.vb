@@ -46,8 +46,8 @@ Partial Public Class frmSetup
         End Try
     End Sub
     ''' <summary>
-    ''' The unit is stored exactly as typed with no check, so only a failing slot index reaches the
-    ''' Catch.
+    ''' The unit is stored exactly as typed, so only a failing slot index reaches the Catch. The
+    ''' empty text of a cancelled box leaves the unit as it was.
     ''' </summary>
     Private Sub lblAUn1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lblAUn1.DoubleClick, lblAUn2.DoubleClick, lblAUn3.DoubleClick, lblAUn4.DoubleClick, lblAUn5.DoubleClick, lblAUn6.DoubleClick
         If ZdrojDat = 3 Then Exit Sub
@@ -59,6 +59,7 @@ Partial Public Class frmSetup
         Dim def As String = lbl.Text
         Dim t As String
         t = InputBox(tx, tt, def)
+        If t = "" Then Exit Sub
         Try
             FyzJedn(c - 1 + posun(c - 1)) = t
             lbl.Text = t
@@ -92,12 +93,15 @@ Partial Public Class frmSetup
         VolajKoniec()
     End Sub
     ''' <summary>
-    ''' Closing is cancelled so the form is only hidden and can be shown again. Closing with the
-    ''' window button applies the settings the same way btnKon does.
+    ''' Closing by the user is cancelled so the form is only hidden and can be shown again. Closing
+    ''' with the window button applies the settings the same way btnKon does. The system's closes
+    ''' go on.
     ''' </summary>
     Private Sub Me_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
-        VolajKoniec()
+        If e.CloseReason = CloseReason.UserClosing Then
+            e.Cancel = True
+            VolajKoniec()
+        End If
     End Sub
     ''' <summary>
     ''' Hides without storing ranges, alarms or histogram options. Limits, units and decimal places

@@ -22,10 +22,11 @@ Partial Public Class frmSetup
         ' The current label text is offered as the default, so confirming without editing stores
         ' the same text again.
         Dim sStare As String = lb.Text
-        ' InputBox returns an empty string when the user cancels, so Cancel stores "" and clears
-        ' the label just as an empty entry would. Passing -1 for both positions leaves the dialog
-        ' at its default position.
+        ' InputBox returns an empty string when the user cancels, so an empty result leaves the
+        ' name and the label as they were. Passing -1 for both positions leaves the dialog at its
+        ' default position.
         Dim sNove As String = InputBox(sDef, sPopis, sStare, -1, -1)
+        If sNove = "" Then Exit Sub
         Try
             ' Labels are numbered from 1 but posun is indexed from 0, so lblM1 reads posun(0). The
             ' slot written is iNr - 1 plus that offset. For example, iNr = 3 with posun(2) = 4

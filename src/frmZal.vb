@@ -1,6 +1,7 @@
 Public Class frmZal
     Private Sub Me_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        e.Cancel = True
+        ' Only the user's close is turned into hiding; the system's closes go on.
+        If e.CloseReason = CloseReason.UserClosing Then e.Cancel = True
         Ukonc()
     End Sub
     Private Sub btnKon_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnKon.Click

@@ -59,9 +59,8 @@ Public Module Zapisovac
                         Next
                         zoznam.Sort(StringComparer.Ordinal)
                         If zoznam.Count = 0 Then
-                            ' No files: the first answer says so, and an end of the list follows.
+                            ' No files: the first answer says so and is the whole list.
                             Posli(s, prikaz, Polozka(If(prikaz = &H30, "", ",")))
-                            Posli(s, prikaz + 1, Polozka(""))
                         Else
                             Posli(s, prikaz, Polozka(zoznam(0)))
                             poloha = 1

@@ -20,6 +20,27 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub ADbaWithItsExtensionInCapitalsOpensWithItsDbxAndDatAndOneWithoutItsDatIsNotLoaded()
+        Dim f As Form1 = OtvorDBA(True)
+        Dim d As String = pracDir
+        File.WriteAllBytes(Path.Combine(d, "dbf", "IXLR_202612161030.DBA"), ZaznamyDBA(10, #12/16/2026 10:30:00 AM#))
+        File.WriteAllBytes(Path.Combine(d, "dbxf", "IXLR_202612161030.dbx"), ZaznamyDBA(10, #12/16/2026 10:30:00 AM#, 5000))
+        File.WriteAllBytes(Path.Combine(d, "welrivexPar", "IXLR_202612161030.dat"), ParametreDAT())
+        OdpovedzSubor(f.OpenFileDialog2, Path.Combine(d, "dbf", "IXLR_202612161030.DBA"))
+        f.cms21.PerformClick()
+        Assert.Empty(Spravy)
+        Assert.Equal(10, PV)
+        Assert.Equal(6000 + 7 + 5000, AInp(7, 11))
+
+        File.WriteAllBytes(Path.Combine(d, "dbf", "bez.dba"), ZaznamyDBA(20, #12/16/2026 10:30:00 AM#))
+        OdpovedzSubor(f.OpenFileDialog2, Path.Combine(d, "dbf", "bez.dba"))
+        f.cms21.PerformClick()
+        Assert.StartsWith(TextCH(155), Spravy.Single())
+        Assert.Equal(10, PV)
+        Assert.Equal("IXLR_202612161030.DBA", MenoSuboru)
+    End Sub
+
+    <Fact>
     Public Sub OpenDbaWithoutDbxLeavesTheDbxOut()
         OtvorDBA(False)
         Assert.False(UkladatAjDBX)
@@ -47,6 +68,30 @@ Public Class FileTests
     End Sub
 
     <Fact>
+    Public Sub ACsvInCapitalsInAFolderWithADotGetsItsOwnDefAndDbxFiles()
+        Dim d As String = Path.Combine(NovyPriecinok(), "v1.0")
+        Directory.CreateDirectory(d)
+        Nastavenia(d, True)
+        ZapisLogger(d, "ixlr_202612151030", 40)
+        File.WriteAllLines(Path.Combine(d, "dbf", "LOG.CSV"), RiadkyCSV(30))
+        File.WriteAllLines(Path.Combine(d, "dbxf", "LOGx.CSV"), RiadkyCSV(30))
+        File.WriteAllLines(Path.Combine(d, "welrivexPar", "LOGx.def"), {"Dx;2;0;50;bar;1;9;2;8"})
+        Dim f As Form1 = OtvorCSV(Spusti(d), Path.Combine(d, "dbf", "LOG.CSV"))
+        Assert.Equal(RiadkyCSV(30), File.ReadAllLines(Path.Combine(d, "dbf", "LOG.CSV")))
+        Assert.True(File.Exists(Path.Combine(d, "welrivexPar", "LOG.def")))
+        Assert.Equal("Dx", MenoAI(6))
+        Assert.Equal(18.0F, AInp(2, 7))
+
+        ' After a .dba with its .dbx, the settings are saved with their dbx part on closing.
+        OdpovedzSubor(f.OpenFileDialog2, Path.Combine(d, "dbf", "ixlr_202612151030.dba"))
+        f.cms21.PerformClick()
+        OtvorCSV(f, Path.Combine(d, "dbf", "LOG.CSV"))
+        f.Close()
+        Assert.Empty(Spravy)
+        Assert.Equal(7, File.ReadAllLines(Path.Combine(d, "welrivexPar", "LOGx.def")).Length)
+    End Sub
+
+    <Fact>
     Public Sub CsvWithABrokenLineOrAFieldThatIsNoNumberIsReported()
         Dim d As String = NovyPriecinok()
         Nastavenia(d, False)
@@ -68,6 +113,10 @@ Public Class FileTests
         OtvorCSV(f, Path.Combine(d, "dbf", "zly.csv"))
         Assert.Equal({TextCH(38)}, Spravy)
         Assert.Same(obrazok, f.PictureBox1.Image)
+        ' The settings still belong to the file loaded before, and closing writes them there.
+        f.Close()
+        Assert.False(File.Exists(Path.Combine(d, "welrivexPar", "zly.def")))
+        Assert.True(File.Exists(Path.Combine(d, "welrivexPar", "uvodzovka.def")))
     End Sub
 
     <Fact>
@@ -75,6 +124,13 @@ Public Class FileTests
         Dim f As Form1 = OtvorDBA(True)
         Dim d As String = pracDir
         Dim hodnota As Single = f.PrepocitajNaS(AInp(10, 2), 2)
+        Dim subory As Integer = Directory.GetFiles(d, "*", SearchOption.AllDirectories).Length
+        OdpovedzSpravu(DialogResult.Yes)
+        OdpovedzSubor(f.SaveFileDialog2)
+        f.btnUlozData.PerformClick()
+        Assert.Equal(subory, Directory.GetFiles(d, "*", SearchOption.AllDirectories).Length)
+        Assert.Equal("ixlr_202612151030.dba", MenoSuboru)
+
         OdpovedzSpravu(DialogResult.Yes)
         OdpovedzSubor(f.SaveFileDialog2, Path.Combine(d, "dbf", "cely.csv"))
         f.btnUlozData.PerformClick()
@@ -85,9 +141,10 @@ Public Class FileTests
         f.btnZI.PerformClick()
         Dim okno As Integer = kon - zac + 1
         OdpovedzSpravu(DialogResult.No)
-        OdpovedzSubor(f.SaveFileDialog2, Path.Combine(d, "dbf", "okno.csv"))
+        OdpovedzSubor(f.SaveFileDialog2, Path.Combine(d, "OKNO.CSV"))
         f.btnUlozData.PerformClick()
-        Assert.Equal(okno, File.ReadAllLines(Path.Combine(d, "dbf", "okno.csv")).Length)
+        Assert.Equal(okno, File.ReadAllLines(Path.Combine(d, "OKNO.CSV")).Length)
+        Assert.True(File.Exists(Path.Combine(d, "OKNO.def")))
         Assert.True(okno < 40)
 
         OtvorCSV(f, Path.Combine(d, "dbf", "cely.csv"))
@@ -121,6 +178,24 @@ Public Class FileTests
         Assert.Equal("b", File.ReadAllText(Path.Combine(d, "welrivexPar", "ab.def")))
         Assert.Equal(6, File.ReadAllLines(Path.Combine(d, "dbxf", "abx.csv")).Length)
         Assert.False(j.Visible)
+
+        ' The same file twice, whose .def is missing: the logs and the dbx files are still joined.
+        File.Delete(Path.Combine(d, "welrivexPar", "a.def"))
+        f.cms23.PerformClick()
+        j.tbJ2.Text = j.tbJ1.Text
+        OdpovedzSubor(j.SaveFileDialog1, Path.Combine(d, "dbf", "aa.csv"))
+        j.btnOK.PerformClick()
+        Assert.Equal(RiadkyCSV(5).Concat(RiadkyCSV(5)), File.ReadAllLines(Path.Combine(d, "dbf", "aa.csv")))
+        Assert.Equal(6, File.ReadAllLines(Path.Combine(d, "dbxf", "aax.csv")).Length)
+
+        ' A name in capitals outside dbf: the .def goes beside the joined log, not over it.
+        f.cms23.PerformClick()
+        j.tbJ2.Text = Path.Combine(d, "dbf", "b.csv")
+        OdpovedzSubor(j.SaveFileDialog1, Path.Combine(d, "AB.CSV"))
+        j.btnOK.PerformClick()
+        Assert.Equal(RiadkyCSV(5).Concat(RiadkyCSV(5)), File.ReadAllLines(Path.Combine(d, "AB.CSV")))
+        Assert.Equal("b", File.ReadAllText(Path.Combine(d, "AB.def")))
+        Assert.Empty(Spravy.Skip(1))
     End Sub
 
     <Fact>

@@ -1,10 +1,10 @@
 ''' <summary>The graph in the main window, on a 40-record .dba a minute apart (input 0 is 1000 + record).</summary>
 Public Class GraphTests
-    ''' <summary>The screen x the click handler maps to record s: its time's place on the axis.</summary>
+    ''' <summary>The x in the graph the click handler maps to record s: its time's place on the axis.</summary>
     Private Shared Function XZaznamu(ByVal s As Integer) As Integer
         Dim pv As Long = s * 60
         pv = pv * (SirX - 1 - 40) / CelyCas + ZacX + 40
-        Return CInt(pv) + 10 + 1
+        Return CInt(pv) + 1
     End Function
 
     <Fact>
@@ -42,6 +42,13 @@ Public Class GraphTests
         Assert.True(JeCasCiara)
         KlikniDoGrafu(f, XZaznamu(30), 300)
         Assert.False(JeCasCiara)
+
+        ' Wherever the window stands, the click is taken where it is in the graph.
+        f.WindowState = FormWindowState.Normal
+        f.Location = New Point(150, 100)
+        Application.DoEvents()
+        KlikniDoGrafu(f, XZaznamu(20), 300)
+        Assert.Equal(20, IndexCasCiara)
         Assert.Empty(Spravy)
     End Sub
 
@@ -102,7 +109,7 @@ Public Class GraphTests
         Assert.Equal({1, 0, 0}, {PA, PI, PO})
         f.btnK.PerformClick()
 
-        KlikniDoGrafu(f, 20, 41 + 45 + SirYA + SirYA \ 2)
+        KlikniDoGrafu(f, 10, 1 + 45 + SirYA + SirYA \ 2)
         Assert.Equal(60, f.Panel1.Left)
         Assert.Equal("A2", f.rbV0.Text)
         f.rbV3.PerformClick()
@@ -110,7 +117,7 @@ Public Class GraphTests
         Assert.Equal("A9", Global.IXLEREL.My.MyProject.Forms.frmSetup.lblAL2.Text)
         Assert.Equal(-200, f.Panel1.Left)
 
-        KlikniDoGrafu(f, 20, 41 + 45 + PA * SirYA + SirYIO \ 2)
+        KlikniDoGrafu(f, 10, 1 + 45 + PA * SirYA + SirYIO \ 2)
         Assert.Equal(60, f.Panel2.Left)
         f.rbI2.PerformClick()
         Assert.Equal(5, posun(6))
@@ -187,6 +194,12 @@ Public Class GraphTests
         Dim s As frmSetup = Global.IXLEREL.My.MyProject.Forms.frmSetup
         Assert.True(s.Visible)
         Assert.Equal("K0", s.lblM1.Text)
+        ' Cancel in the box of a double-clicked name or unit keeps what was there.
+        For Each popis As Label In {s.lblM1, s.lblAUn1}
+            OdpovedzSpravu(DialogResult.Cancel)
+            Klikni(popis, "OnDoubleClick")
+        Next
+        Assert.Equal({"K0", "u0", "K0", "u0"}, {s.lblM1.Text, s.lblAUn1.Text, MenoAI(0), FyzJedn(0)})
         s.nudYOd1.Value = 4
         s.nudYDo1.Value = 6
         s.nudYAL11.Value = 4.5D

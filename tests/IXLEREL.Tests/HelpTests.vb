@@ -25,5 +25,21 @@ Public Class HelpTests
         Assert.Equal(1.05F, h.rtbHelp.ZoomFactor, 3)
         h.btnJedna.PerformClick()
         Assert.Equal(1.0F, h.rtbHelp.ZoomFactor)
+
+        ' The user's close hides a window to be shown again; the system's close (an exit or a
+        ' shutdown) is let through by every window.
+        Dim zatvor = Function(okno As Form, dovod As CloseReason) As Boolean
+                         Dim e As New FormClosingEventArgs(dovod, False)
+                         GetType(Form).GetMethod("OnFormClosing", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(okno, {e})
+                         Return e.Cancel
+                     End Function
+        Assert.True(zatvor(h, CloseReason.UserClosing))
+        Assert.False(h.Visible)
+        With Global.IXLEREL.My.MyProject.Forms
+            For Each okno As Form In {h, .frmSetup, .frmGNRSetup, .frmZal, .frmWelrivex}
+                Assert.False(zatvor(okno, CloseReason.ApplicationExitCall), okno.Name)
+            Next
+        End With
+        Assert.Empty(Spravy)
     End Sub
 End Class

@@ -15,7 +15,7 @@ Public Class LoggerTests
 
     ''' <summary>
     ''' Starts the stand-in on a folder with the given .dba files (n records each, with .dbx and
-    ''' .dat) and two .bmp files, and writes the program's settings to reach it.
+    ''' .dat) and two .bmp files, the second the larger, and writes the program's settings to reach it.
     ''' </summary>
     Private Function Spusti(ByVal dbx As Boolean, ByVal dba As Integer(), Optional ByVal arch As String = "False;2") As Form1
         z = NovyPriecinok()
@@ -26,8 +26,8 @@ Public Class LoggerTests
             File.WriteAllBytes(Path.Combine(z, meno & ".dbx"), ZaznamyDBA(dba(k), #12/15/2026 10:30:00 AM#.AddDays(k), 5000))
             File.WriteAllBytes(Path.Combine(z, meno & ".dat"), ParametreDAT())
         Next
-        File.WriteAllBytes(Path.Combine(z, "ixlr-20261215103045.bmp"), Enumerable.Range(0, 300).Select(Function(i) CByte(i Mod 7)).ToArray())
-        File.WriteAllBytes(Path.Combine(z, "ixlr-20261216090010.bmp"), New Byte(63) {})
+        File.WriteAllBytes(Path.Combine(z, "ixlr-20261215103045.bmp"), New Byte(63) {})
+        File.WriteAllBytes(Path.Combine(z, "ixlr-20261216090010.bmp"), Enumerable.Range(0, 300).Select(Function(i) CByte(i Mod 7)).ToArray())
         Dim port As Integer = VolnyPort()
         Dim server As New Threading.Thread(Sub() Global.Zapisovac.Zapisovac.Main({z, port.ToString}))
         server.IsBackground = True
@@ -54,6 +54,16 @@ Public Class LoggerTests
         f.cms31.PerformClick()
         Assert.True(Okno.Visible)
         Assert.Equal({"ixlr-202612151030.dba 40 15.12.2026 10:30:00", "ixlr-202612161030.dba 10 16.12.2026 10:30:00"}, Zoznam())
+        ' The dates come from the names in the same way under a culture with the month first.
+        Okno.btnKon.PerformClick()
+        Dim kultura As Globalization.CultureInfo = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+        Try
+            f.cms31.PerformClick()
+            Assert.Equal(#12/15/2026 10:30:00 AM#.ToString(), Okno.ListView1.Items(0).SubItems(2).Text)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = kultura
+        End Try
         Okno.ListView1.Items(0).Selected = True
         Okno.btnOpen.PerformClick()
         Assert.False(Okno.Visible)
@@ -93,8 +103,13 @@ Public Class LoggerTests
     <Fact>
     Public Sub BmpListSaveAndDelete()
         Dim f As Form1 = Spusti(False, {})
+        ' A logger with no .dba lists none and is ready for the next command.
+        f.cms31.PerformClick()
+        Assert.Empty(Zoznam())
+        Assert.True(Okno.btnSave.Enabled)
+        Okno.btnKon.PerformClick()
         f.cms32.PerformClick()
-        Assert.Equal({"ixlr-20261215103045.bmp 300 15.12.2026 10:30:45", "ixlr-20261216090010.bmp 64 16.12.2026 9:00:10"}, Zoznam())
+        Assert.Equal({"ixlr-20261215103045.bmp 64 15.12.2026 10:30:45", "ixlr-20261216090010.bmp 300 16.12.2026 9:00:10"}, Zoznam())
         Okno.ListView1.Items(0).Selected = True
         Okno.ListView1.Items(1).Selected = True
         Okno.btnSave.PerformClick()
@@ -105,7 +120,11 @@ Public Class LoggerTests
         Okno.ListView1.Items(0).Selected = True
         Okno.btnDel.PerformClick()
         Assert.False(File.Exists(Path.Combine(z, "ixlr-20261215103045.bmp")))
-        Assert.Equal({"ixlr-20261216090010.bmp 64 16.12.2026 9:00:10"}, Zoznam())
+        Assert.Equal({"ixlr-20261216090010.bmp 300 16.12.2026 9:00:10"}, Zoznam())
+        Okno.ListView1.Items(0).Selected = True
+        Okno.btnDel.PerformClick()
+        Assert.Empty(Zoznam())
+        Assert.Empty(Spravy)
     End Sub
 
     <Fact>

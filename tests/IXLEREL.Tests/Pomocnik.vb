@@ -50,14 +50,17 @@ Module Pomocnik
     End Function
 
     ''' <summary>
-    ''' The next time this dialog opens, a file dialog gets this path and its Open or Save button,
-    ''' another dialog (print) its OK.
+    ''' The next time this dialog opens, a file dialog gets this path and its Open or Save button
+    ''' (with no path, its Cancel), another dialog (print) its OK.
     ''' </summary>
     Public Sub OdpovedzSubor(ByVal dialog As CommonDialog, Optional ByVal cesta As String = Nothing)
         Odpovede.Enqueue(New KeyValuePair(Of CommonDialog, String)(dialog, cesta))
     End Sub
 
-    ''' <summary>The next message box is answered with this button; without one it gets OK.</summary>
+    ''' <summary>
+    ''' The next message box or input box is answered with this button; a message box without one
+    ''' gets OK.
+    ''' </summary>
     Public Sub OdpovedzSpravu(ByVal vysledok As DialogResult)
         Odpovede.Enqueue(vysledok)
     End Sub
@@ -68,8 +71,8 @@ Module Pomocnik
     End Function
 
     ''' <summary>A click on a control that has no PerformClick, such as a label.</summary>
-    Public Sub Klikni(ByVal c As Control)
-        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    Public Sub Klikni(ByVal c As Control, Optional ByVal udalost As String = "OnClick")
+        GetType(Control).GetMethod(udalost, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
     End Sub
 
     ''' <summary>A key as it reaches the main window (ProcessCmdKey).</summary>
@@ -77,10 +80,10 @@ Module Pomocnik
         GetType(Form1).GetMethod("ProcessCmdKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f, {New Message(), k})
     End Sub
 
-    ''' <summary>A click in the graph with the mouse at screen point x, y, which the click handler reads.</summary>
+    ''' <summary>A click at point x, y of the graph's picture box, with the mouse there on the screen.</summary>
     Public Sub KlikniDoGrafu(ByVal f As Form1, ByVal x As Integer, ByVal y As Integer)
-        Cursor.Position = New Point(x, y)
-        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+        Cursor.Position = f.PictureBox1.PointToScreen(New Point(x, y))
+        GetType(Control).GetMethod("OnMouseClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(f.PictureBox1, {New MouseEventArgs(MouseButtons.Left, 1, x, y, 0)})
     End Sub
 
     ''' <summary>Does what a user does once, after ms, while the program runs its messages.</summary>
@@ -112,11 +115,15 @@ Module Pomocnik
                 Else
                     f.DialogResult = DialogResult.OK
                 End If
+            ElseIf f.GetType() Is GetType(Form) AndAlso Odpovede.Count > 0 AndAlso TypeOf Odpovede.Peek() Is DialogResult Then
+                f.DialogResult = Odpovede.Dequeue() 'InputBox
             ElseIf Odpovede.Count > 0 AndAlso TypeOf Odpovede.Peek() Is KeyValuePair(Of CommonDialog, String) Then
                 Dim p As KeyValuePair(Of CommonDialog, String) = Odpovede.Peek()
                 If Pole(p.Key, "form", GetType(CommonDialog)) Is f Then
                     Odpovede.Dequeue()
-                    If TypeOf p.Key Is FileDialog Then
+                    If TypeOf p.Key Is FileDialog And p.Value Is Nothing Then
+                        Pole(p.Key, "cancelButton", GetType(FileDialog)).PerformClick()
+                    ElseIf TypeOf p.Key Is FileDialog Then
                         Pole(p.Key, "fileNameComboBox", GetType(FileDialog)).Text = p.Value
                         Pole(p.Key, "openSaveButton", GetType(FileDialog)).PerformClick()
                     Else
