@@ -88,15 +88,14 @@ Partial Public Class Form1
                     row += 1
                 End While
             End Using
-            ' PV counts the records read, not the malformed ones that were skipped.
-            PV = row
-
-            ' Zero or one record is rejected. By this point MenoSuboru already refers to the new
-            ' file, mds still to the last one.
-            If PV <= 1 Then
+            ' Zero or one record is rejected, and PV keeps the count of the file loaded last time.
+            ' By this point MenoSuboru already refers to the new file, mds still to the last one.
+            If row <= 1 Then
                 MsgBox(TextCH(37))
                 Cursor = Cursors.Default
             Else
+                ' PV counts the records read, not the malformed ones that were skipped.
+                PV = row
                 ' mds is read back below, when the extended .def path is built.
                 mds = FileDef
                 If My.Computer.FileSystem.FileExists(FileDef) Then

@@ -113,6 +113,13 @@ Public Class FileTests
         OtvorCSV(f, Path.Combine(d, "dbf", "zly.csv"))
         Assert.Equal({TextCH(38)}, Spravy)
         Assert.Same(obrazok, f.PictureBox1.Image)
+        ' A log of one record is refused, and the one shown before still zooms.
+        Dim zaznamy As Integer = PV
+        File.WriteAllLines(Path.Combine(d, "dbf", "jeden.csv"), RiadkyCSV(1))
+        OtvorCSV(f, Path.Combine(d, "dbf", "jeden.csv"))
+        Assert.Equal({TextCH(38), TextCH(37)}, Spravy)
+        f.btnZI.PerformClick()
+        Assert.Equal(zaznamy, PV)
         ' The settings still belong to the file loaded before, and closing writes them there.
         f.Close()
         Assert.False(File.Exists(Path.Combine(d, "welrivexPar", "zly.def")))
