@@ -19,6 +19,8 @@ Public Class StartTests
         Dim d As String = NovyPriecinok()
         Dim prac As String = NovyPriecinok()
         File.WriteAllLines(Path.Combine(d, "GNRSetup.def"), {"True", "127.0.0.1;5000", "COM3;9600", "True", "True;4", prac, "250;3"})
+        ' A backup made just now, so the monthly backup is not due while no logger listens.
+        File.WriteAllText(Path.Combine(prac, "Time.bck"), Now.ToString())
         Dim f As Form1 = Spusti(d)
         Dim g As frmGNRSetup = Global.IXLEREL.My.MyProject.Forms.frmGNRSetup
         Assert.True(Ethernet And g.rbEth.Checked)
