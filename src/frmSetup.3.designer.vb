@@ -1,4 +1,0 @@
-Partial Class frmSetup
-    Inherits System.Windows.Forms.Form
-
-End Class
