@@ -3,11 +3,11 @@ Partial Public Class Form1
 
     Public Sub Kresli()
 
-        Dim ByOdt(11) As Single
-        Dim YAlarm1(11) As Integer
-        Dim YAlarm2(11) As Integer
+        Dim ByOdt(PocAI) As Single
+        Dim YAlarm1(PocAI) As Integer
+        Dim YAlarm2(PocAI) As Integer
 
-        Dim YIndexCas(11) As Integer
+        Dim YIndexCas(PocAI) As Integer
 
         Dim posX As Long
         Dim posY As Long
@@ -171,7 +171,7 @@ Partial Public Class Form1
         ' Each digital strip takes 3.5 % of the plot height. The rest, after (PI + PO) such
         ' strips, is split among PA analog strips. For example, a height of 600 gives 545 px and
         ' SirYIO of about 19.
-        SirYIO = 0.035 * (PictureBox1.Height - 30 - ZacY)
+        SirYIO = PIPOdielik * (PictureBox1.Height - 30 - ZacY)
         SirYA = (PictureBox1.Height - 30 - ZacY - (PI + PO) * SirYIO) / PA
 
         xg.TextRenderingHint = Drawing.Text.TextRenderingHint.AntiAliasGridFit
@@ -368,8 +368,8 @@ Partial Public Class Form1
                         ' *** zaciatok ***
                         'pocitam Ysharp prve
 
-                        hodnota = DInp(i, p) * 20000 * -0.95
-                        posyA1 = (hodnota) / 20000 * (2 - SirYIO + 2) + ZacY + SirYIO - 2
+                        hodnota = DInp(i, p) * ROZSAH * -0.95
+                        posyA1 = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2
 
 
                         For i = zac + krok To kon Step krok
@@ -377,8 +377,8 @@ Partial Public Class Form1
                             posX = PocetVzosocV * (SirX - 1 - 40) / CelyCas + ZacX + 40
 
 
-                            hodnota = DInp(i, p) * 20000 * -0.95
-                            posyA = (hodnota) / 20000 * (2 - SirYIO + 2) + ZacY + SirYIO - 2
+                            hodnota = DInp(i, p) * ROZSAH * -0.95
+                            posyA = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2
 
                             ' Horizontal then vertical, so a digital trace holds its level until
                             ' the next sample and then steps.
@@ -401,16 +401,16 @@ Partial Public Class Form1
                         ' *** zaciatok ***
                         'pocitam Ysharp prve
 
-                        hodnota = DOut(i, j - 11) * 20000 * -0.95
-                        posyA1 = (hodnota) / 20000 * (2 - SirYIO + 2) + ZacY + SirYIO - 2
+                        hodnota = DOut(i, j - 11) * ROZSAH * -0.95
+                        posyA1 = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2
 
 
                         For i = zac + krok To kon Step krok
                             PocetVzosocV = DateDiff(DateInterval.Second, cas(zac), cas(i))
                             posX = PocetVzosocV * (SirX - 1 - 40) / CelyCas + ZacX + 40
 
-                            hodnota = DOut(i, j - 11) * 20000 * -0.95
-                            posyA = (hodnota) / 20000 * (2 - SirYIO + 2) + ZacY + SirYIO - 2
+                            hodnota = DOut(i, j - 11) * ROZSAH * -0.95
+                            posyA = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2
                             xg.DrawLine(Pen(j - 1), posX1, posyA1, posX, posyA1)
                             xg.DrawLine(Pen(j - 1), posX, posyA1, posX, posyA)
 

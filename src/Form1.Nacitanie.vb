@@ -63,7 +63,7 @@ Partial Public Class Form1
         ' This rebuilds the formats for all 12 channels, not only the six shown. A DecPlace
         ' outside 0..3 keeps the previous FmtAi string. It must run before the Format calls below,
         ' which read FmtAi.
-        For i As Integer = 0 To 11 'ZASTAVY POCTU DESATINNYCH CIFER
+        For i As Integer = 0 To PocAI 'ZASTAVY POCTU DESATINNYCH CIFER
             Select Case DecPlace(i)
                 Case 0
                     FmtAi(i) = "0"
@@ -239,7 +239,7 @@ Partial Public Class Form1
     ''' </summary>
     Public Sub InitMinMax()
         Dim i As Integer
-        For i = 0 To 12 - 1
+        For i = 0 To PocAI
             Min(i) = 1000000
             Max(i) = -1000000
         Next i
@@ -248,7 +248,7 @@ Partial Public Class Form1
     Public Sub NastavABAC()
         '============NASTAVENIE ZOBRAZENIH ROZSAHOV============
         If ZdrojDat = 3 Then 'USB=BINARY
-            For i As Integer = 0 To 12 - 1
+            For i As Integer = 0 To PocAI
                 ZobOd(i) = Min(i) 'PODKLAD PRE AUTOSCALE
                 ZobDo(i) = Max(i)
                 ' In USB mode the raw Min/Max are taken as the display range with no conversion.
@@ -258,7 +258,7 @@ Partial Public Class Form1
                 Alarm2V(i) = ZobDo(i)
             Next i
         Else
-            For i As Integer = 0 To 12 - 1
+            For i As Integer = 0 To PocAI
                 ZobOd(i) = PrepocitajNaS(Min(i), i) 'KONVERZIA NIE 1:1
                 ZobDo(i) = PrepocitajNaS(Max(i), i)
                 ' Alarm1 and Alarm2 stay in raw Min/Max units, while Alarm1V and Alarm2V use the

@@ -600,9 +600,9 @@ Partial Public Class Form1
                 ' The view window is clamped in this order, so for short logs the upper limits
                 ' win. With PV = 100, zac ends in 0..85 and kon in 14..99. With PV = 10, zac
                 ' becomes -5 and is then raised to 0, while kon is raised to 14 and then cut to 9.
-                If zac > PV - 14 - 1 Then zac = PV - 14 - 1
+                If zac > PV - MINVD - 1 Then zac = PV - MINVD - 1
                 If zac < 0 Then zac = 0
-                If kon < 14 Then kon = 14
+                If kon < MINVD Then kon = MINVD
                 If kon > PV - 1 Then kon = PV - 1
 
                 ' This marks the data as coming from a file, which is what the check at the start

@@ -627,14 +627,14 @@ Partial Public Class Form1
                 ' new window is half as wide and centred on it: 100 to 300 with the line at 250
                 ' gives 200 to 300. The / operator yields a Double, which is rounded back to
                 ' Integer.
-                If k - z > 14 Then
+                If k - z > MINVD Then
                     zac = IndexCasCiara - ((k - z) / 4)
                     If zac < 0 Then zac = 0
                     kon = IndexCasCiara + ((k - z) / 4)
                     If kon > PV - 1 Then kon = PV - 1
                 End If
             Else
-                If kon - zac > 14 Then
+                If kon - zac > MINVD Then
                     ' Without a time line, a quarter is cut from each side: 100 to 300 becomes 150
                     ' to 250.
                     zac = z + ((k - z) / 4)
@@ -737,7 +737,7 @@ Partial Public Class Form1
         ' Sets one Y range for each analog channel 0 to 11. Mode 0 uses AOd/ADo when ZdrojDat is
         ' 3, otherwise 0 to 20000. Mode 1 uses ZobOd/ZobDo, converted with PrepocitajNaI unless
         ' ZdrojDat is 3. Mode 2 uses Min and Max.
-        For i As Integer = 0 To 11
+        For i As Integer = 0 To PocAI
             Select Case RezimYZoom
                 Case 0
                     If ZdrojDat = 3 Then
@@ -745,7 +745,7 @@ Partial Public Class Form1
                         KDo(i) = ADo(i)
                     Else
                         KOd(i) = 0
-                        KDo(i) = 20000
+                        KDo(i) = ROZSAH
                     End If
                 Case 1
 
@@ -980,8 +980,8 @@ Partial Public Class Form1
         Dim stream() As Byte = New Byte(1) {}
         Dim kodJazyka As String
 
-        If Jazyk = 0 Then
-            Jazyk = 1
+        If Jazyk = JazykSlovensky Then
+            Jazyk = JazykAnglicky
             btnJazyk.Image = My.Resources.GBF
             kodJazyka = "EN"
             ' UTF-7 writes these ASCII letters unchanged, so lang.def holds the two bytes EN or
@@ -989,7 +989,7 @@ Partial Public Class Form1
             stream = System.Text.Encoding.UTF7.GetBytes(kodJazyka)
             My.Computer.FileSystem.WriteAllBytes(aplikDir + "\lang.def", stream, False)
         Else
-            Jazyk = 0
+            Jazyk = JazykSlovensky
             btnJazyk.Image = My.Resources.SF
             kodJazyka = "SK"
             stream = System.Text.Encoding.UTF7.GetBytes(kodJazyka)

@@ -25,11 +25,11 @@ Partial Public Class Form1
             s = System.Text.Encoding.UTF7.GetString(br)
             Select Case s
                 Case "EN"
-                    Jazyk = 1
+                    Jazyk = JazykAnglicky
                     btnJazyk.Image = My.Resources.GBF
                 Case "SK"
                 Case Else
-                    Jazyk = 0
+                    Jazyk = JazykSlovensky
 
                     btnJazyk.Image = My.Resources.SF
             End Select
@@ -38,11 +38,11 @@ Partial Public Class Form1
             s = "SK"
             br = System.Text.Encoding.UTF7.GetBytes(s)
             My.Computer.FileSystem.WriteAllBytes("lang.def", br, False)
-            Jazyk = 0
+            Jazyk = JazykSlovensky
         End If
         ' This runs once Jazyk is settled and before the TextCH labels below are built.
         InitTexty()
-        PictureBox1.Location = New Point(10, 40)
+        PictureBox1.Location = New Point(PBLX, PBLY)
         ' The picture box fills the form minus fixed margins. An 800 by 600 form gives 770 by 520.
         PictureBox1.Size = New Size(Width - 30, Height - 80)
         'Obrysovanie kanalov
@@ -219,9 +219,9 @@ Partial Public Class Form1
             ' 0, ADo 100 and x 25 the result is 5000. Readings outside the range are not clamped.
             ' If AOd equals ADo or k is out of range, the conversion or the indexing throws and
             ' the result falls back to 20000.
-            PrepocitajNaI = CInt(20000 * (x - AOd(k)) / (ADo(k) - AOd(k)))
+            PrepocitajNaI = CInt(ROZSAH * (x - AOd(k)) / (ADo(k) - AOd(k)))
         Catch ex As Exception
-            PrepocitajNaI = 20000
+            PrepocitajNaI = ROZSAH
         End Try
     End Function
 
@@ -229,7 +229,7 @@ Partial Public Class Form1
         Try
             ' This is the inverse of PrepocitajNaI. With AOd 0 and ADo 100, an x of 5000 gives
             ' back 25.
-            PrepocitajNaS = (ADo(k) - AOd(k)) * x / 20000 + AOd(k)
+            PrepocitajNaS = (ADo(k) - AOd(k)) * x / ROZSAH + AOd(k)
         Catch ex As Exception
             PrepocitajNaS = AOd(k)
         End Try

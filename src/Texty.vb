@@ -352,17 +352,17 @@ Module Texty
         ' Only 0 (Slovak) and 1 (English) are handled. For any other value TextCH keeps its
         ' previous contents, and the controls below are still set from it.
         Select Case Jazyk
-            Case 0  'Slovensky
+            Case JazykSlovensky
                 ' The loop runs to 160 although the tables are filled only to 155. TextSlovensky,
                 ' TextAnglicky and TextCH must therefore all have an upper bound of at least 160,
                 ' or the copy throws IndexOutOfRangeException. Entries 156 to 160 are copied as
                 ' they stand. Texts not put on any control below, such as 35 to 42 or 137 to 155,
                 ' still switch language, because the whole range is copied.
-                For i = 0 To 160
+                For i = 0 To PCH
                     TextCH(i) = TextSlovensky(i)
                 Next i
-            Case 1  'Anglicky
-                For i = 0 To 160
+            Case JazykAnglicky
+                For i = 0 To PCH
                     TextCH(i) = TextAnglicky(i)
                 Next i
         End Select

@@ -257,7 +257,7 @@ Public Class frmReport
                     For j = 0 To 5
                         ' The seed of 20000 means a block minimum is found only among raw values
                         ' below 20000.
-                        Suma(j) = 20000
+                        Suma(j) = ROZSAH
                         For n = (i + 1 - Krok) To i
                             If AInp(n, j) < Suma(j) Then Suma(j) = AInp(n, j)
                         Next
@@ -314,7 +314,7 @@ Public Class frmReport
 
                 ElseIf frmGNRSetup.rbR5.Checked Then
                     For j = 0 To 5
-                        Suma(j) = 20000
+                        Suma(j) = ROZSAH
                         For n = (i + 1 - Krok) To i
                             If AInp(n, j) < Suma(j) Then Suma(j) = AInp(n, j)
                         Next

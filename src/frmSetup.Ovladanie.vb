@@ -134,7 +134,7 @@ Partial Public Class frmSetup
             ' from its Alarm1V and Alarm2V. Those arrays must be filled before this loop runs.
             ' When ZdrojDat is 3 the values are used as they are; otherwise Form1.PrepocitajNaI
             ' converts each one by its slot index.
-            For i = 0 To 11
+            For i = 0 To PocAI
                 If ZdrojDat = 3 Then
                     Alarm1(i) = Alarm1V(i)
                     Alarm2(i) = Alarm2V(i)
