@@ -370,7 +370,7 @@ Partial Public Class Form1
                 ' Each record is 32 bytes. CInt rounds to the nearest even integer rather than
                 ' truncating, so 100 bytes gives 3 records but 112 bytes (3.5) gives 4. A count of
                 ' 0 or 1 is treated as an empty file.
-                PCSubDlz = CInt(length / 32) 'DLZKA DBAXF
+                PCSubDlz = CInt(length / DLZZAZ) 'DLZKA DBAXF
                 If PCSubDlz <= 1 Then
                     MsgBox(TextCH(37)) 'PRAZDNY SUBOR
                     Exit Sub          'UZ TU NIC VIAC NEBUDEM ROBIT AK JE PRAZDNY SUBOR...

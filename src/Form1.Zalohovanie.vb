@@ -190,7 +190,7 @@ Partial Public Class Form1
             End If
             ' A file is skipped when its local copy holds 32 bytes per record. For example, 100
             ' records must give 3200 bytes, or the file is read again.
-            If ok And pom = SelFiles(0, 1) * 32 Then
+            If ok And pom = SelFiles(0, 1) * DLZZAZ Then
             ElseIf Ethernet Then
                 semafor = False
                 FuncOpen = False
@@ -203,10 +203,10 @@ Partial Public Class Form1
                 Loop Until semafor
             Else
                 semafor = False
-                frmWelrivex.StartCitDBA232(50, False)
+                frmWelrivex.StartCitDBA232(CMDSFDBA, False)
                 Do
                     Application.DoEvents()
-                    If CitSub = 3 Then
+                    If CitSub = TSDBX Then
                         frmZal.lblZal.Text = MenoSuboruDBX + "  " + CInt(100 * RecNum / WelrivexSubDlz).ToString + "%"
                     Else
                         frmZal.lblZal.Text = SelFiles(0, 0) + "  " + CInt(100 * RecNum / WelrivexSubDlz).ToString + "%"

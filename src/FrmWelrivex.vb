@@ -99,11 +99,11 @@ Public Class frmWelrivex
         ListView1.Columns.Add(TextCH(71), 150, HorizontalAlignment.Left) 'datum
 
         If SuboryDBA Then
-            OutBuf(0) = 2
-            OutBuf(1) = 48
+            OutBuf(0) = STX
+            OutBuf(1) = CMDDIR
         Else
-            OutBuf(0) = 2
-            OutBuf(1) = 64
+            OutBuf(0) = STX
+            OutBuf(1) = CMDDIRB
         End If
         DlzOdp = 35
         PocSub = 0
@@ -139,7 +139,7 @@ Public Class frmWelrivex
         If Ethernet = True Then
             UrobOpenEth()
         Else
-            UrobSoSuborom(50, True)
+            UrobSoSuborom(CMDSFDBA, True)
         End If
 
     End Sub
@@ -149,9 +149,9 @@ Public Class frmWelrivex
             UrobSaveEth()
         Else
             If SuboryDBA Then
-                UrobSoSuborom(50, False)
+                UrobSoSuborom(CMDSFDBA, False)
             Else
-                UrobSoSuborom(66, False)
+                UrobSoSuborom(CMDSFBMP, False)
             End If
         End If
 
@@ -160,15 +160,15 @@ Public Class frmWelrivex
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
         If Ethernet = True Then
             If SuboryDBA Then
-                ZmazSubor(63)
+                ZmazSubor(CMDDELFILE)
             Else
-                ZmazSubor(79)
+                ZmazSubor(CMDDELB)
             End If
         Else
             If SuboryDBA Then
-                UrobSoSuborom(63, False)
+                UrobSoSuborom(CMDDELFILE, False)
             Else
-                UrobSoSuborom(79, False)
+                UrobSoSuborom(CMDDELB, False)
             End If
         End If
 
@@ -189,10 +189,10 @@ Public Class frmWelrivex
             MenoSuboruPS = SelFiles(0, 0)
             Meno2OutBuf(MenoSuboruPS)
             System.Windows.Forms.Application.DoEvents()
-            OutBuf(0) = 2
+            OutBuf(0) = STX
             OutBuf(1) = akcia
             DlzOdp = 4
-            CitSub = 1
+            CitSub = TSDBA
             ' Povolbtn sets semafor when the logger refuses a file or the last one is deleted.
             semafor = False
             NetworkSumaAWrite(35)
@@ -233,17 +233,17 @@ Public Class frmWelrivex
         Zakazbtn()
         IndexSelFiles = 0
         WelrivexSubDlz = SelFiles(0, 1)
-        ReDim bufnadat(WelrivexSubDlz * 32 - 1)
+        ReDim bufnadat(WelrivexSubDlz * DLZZAZ - 1)
         MenoSuboruPS = SelFiles(0, 0)
         Meno2OutBuf(MenoSuboruPS)
         lblPriebeh.Text = CStr(0) & "%"
         pbPriebeh.Value = 0
         System.Windows.Forms.Application.DoEvents()
-        OutBuf(0) = 2
-        OutBuf(1) = 50
+        OutBuf(0) = STX
+        OutBuf(1) = CMDSFDBA
 
         DlzOdp = 4
-        CitSub = 1
+        CitSub = TSDBA
         NetworkSumaAWrite(35)
 
         Do
@@ -266,14 +266,14 @@ Public Class frmWelrivex
                 End If
 
                 pocesum = tcpClient.Available
-                b = CInt(100 * (pocesum / 32) / WelrivexSubDlz)
+                b = CInt(100 * (pocesum / DLZZAZ) / WelrivexSubDlz)
                 If b > 100 Then b = 100
 
                 lblPriebeh.Text = b.ToString & "%"
                 pbPriebeh.Value = b
                 If Zalohovanie Then frmZal.lblZal.Text = MenoSuboruPS & " " & b.ToString & "%"
                 System.Windows.Forms.Application.DoEvents()
-            Loop Until pocesum >= WelrivexSubDlz * 32 + 3
+            Loop Until pocesum >= WelrivexSubDlz * DLZZAZ + 3
             networkStream.Read(Sprava, 0, pocesum)
             SpracujSpravu()
             ' Zmena: novy vyber dat pri citani DBA bloku
@@ -294,7 +294,7 @@ Public Class frmWelrivex
                         Exit Sub
                     End If
                     pocesum = tcpClient.Available
-                    b = CInt(100 * (pocesum / 32) / WelrivexSubDlz)
+                    b = CInt(100 * (pocesum / DLZZAZ) / WelrivexSubDlz)
                     If b > 100 Then b = 100
                     lblPriebeh.Text = b.ToString & "%"
                     pbPriebeh.Value = b
@@ -307,7 +307,7 @@ Public Class frmWelrivex
                         porovnDP = pocesum
                         porovnD = 0
                     End If
-                Loop Until porovnD > 5000 OrElse pocesum >= WelrivexSubDlz * 32 + 3
+                Loop Until porovnD > 5000 OrElse pocesum >= WelrivexSubDlz * DLZZAZ + 3
                 networkStream.Read(Sprava, 0, pocesum)
                 If porovnD > 5000 Then
                     menoVP = Sprava(pocesum - 1)
@@ -315,7 +315,7 @@ Public Class frmWelrivex
                     Do
                         Sprava(pocesum) = 0
                         pocesum = pocesum + 1
-                    Loop While pocesum < WelrivexSubDlz * 32 + 3
+                    Loop While pocesum < WelrivexSubDlz * DLZZAZ + 3
                     Sprava(pocesum - 1) = menoVP
                 End If
                 SpracujSpravu()
@@ -391,11 +391,11 @@ Public Class frmWelrivex
         lblPriebeh.Text = CStr(0) & "%"
         pbPriebeh.Value = 0
         System.Windows.Forms.Application.DoEvents()
-        OutBuf(0) = 2
-        OutBuf(1) = 66
+        OutBuf(0) = STX
+        OutBuf(1) = CMDSFBMP
 
         DlzOdp = 4
-        CitSub = 1
+        CitSub = TSDBA
         NetworkSumaAWrite(35)
 
         Do
@@ -438,15 +438,15 @@ Public Class frmWelrivex
         Zakazbtn()
         IndexSelFiles = 0
         WelrivexSubDlz = SelFiles(0, 1)
-        ReDim bufnadat(WelrivexSubDlz * 32 - 1)
+        ReDim bufnadat(WelrivexSubDlz * DLZZAZ - 1)
 
-        OutBuf(0) = 2
+        OutBuf(0) = STX
         OutBuf(1) = akcia
         MenoSuboruPS = SelFiles(0, 0)
         Meno2OutBuf(MenoSuboruPS)
 
         DlzOdp = 4
-        CitSub = 1
+        CitSub = TSDBA
         SerialPort1.ReceivedBytesThreshold = DlzOdp
         SerialPort1SumaAWrite(35)
     End Sub
@@ -475,12 +475,12 @@ Public Class frmWelrivex
         j = 0
         While j <= dlz - 1
             ' udalosti
-            Udalost(j) = buf(29 + j * 32) * 256 + buf(28 + j * 32)
+            Udalost(j) = buf(29 + j * DLZZAZ) * 256 + buf(28 + j * DLZZAZ)
             i = 0
             While i <= 5
                 'AINP
-                AInp(j, i) = CInt(buf(2 * i + 3 + j * 32)) * 256 + CInt(buf(2 * i + 2 + j * 32))
-                If CInt(buf(2 * i + 3 + j * 32)) > 127 Then
+                AInp(j, i) = CInt(buf(2 * i + 3 + j * DLZZAZ)) * 256 + CInt(buf(2 * i + 2 + j * DLZZAZ))
+                If CInt(buf(2 * i + 3 + j * DLZZAZ)) > 127 Then
                     AInp(j, i) = AInp(j, i) - 65536
                 End If
 
@@ -494,47 +494,47 @@ Public Class frmWelrivex
 
             'D Input
             DInp(j, 0) = False
-            If (buf(14 + j * 32) And &H1) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H1) <> 0 Then
                 DInp(j, 0) = True
             End If
             DInp(j, 1) = False
-            If (buf(14 + j * 32) And &H2) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H2) <> 0 Then
                 DInp(j, 1) = True
             End If
             DInp(j, 2) = False
-            If (buf(14 + j * 32) And &H4) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H4) <> 0 Then
                 DInp(j, 2) = True
             End If
             DInp(j, 3) = False
-            If (buf(14 + j * 32) And &H8) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H8) <> 0 Then
                 DInp(j, 3) = True
             End If
             'D OUTP
             DOut(j, 0) = False
-            If (buf(16 + j * 32) And &H1) <> 0 Then
+            If (buf(16 + j * DLZZAZ) And &H1) <> 0 Then
                 DOut(j, 0) = True
             End If
             DOut(j, 1) = False
-            If (buf(16 + j * 32) And &H2) <> 0 Then
+            If (buf(16 + j * DLZZAZ) And &H2) <> 0 Then
                 DOut(j, 1) = True
             End If
             DOut(j, 2) = False
-            If (buf(16 + j * 32) And &H4) <> 0 Then
+            If (buf(16 + j * DLZZAZ) And &H4) <> 0 Then
                 DOut(j, 2) = True
             End If
             DOut(j, 3) = False
-            If (buf(16 + j * 32) And &H8) <> 0 Then
+            If (buf(16 + j * DLZZAZ) And &H8) <> 0 Then
                 DOut(j, 3) = True
             End If
             'Datum a cas
-            longGMT = CLng(buf(27 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(26 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(25 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(24 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(23 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(22 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(21 + j * 32))
-            longGMT = (longGMT << 8) + CLng(buf(20 + j * 32))
+            longGMT = CLng(buf(27 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(26 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(25 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(24 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(23 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(22 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(21 + j * DLZZAZ))
+            longGMT = (longGMT << 8) + CLng(buf(20 + j * DLZZAZ))
             cas(j) = DateTime.FromFileTimeUtc(longGMT)
 
             j = j + 1
@@ -552,8 +552,8 @@ Public Class frmWelrivex
             i = 0
             While i <= 5
                 'AINP
-                AInp(j, i + 6) = CInt(buf(2 * i + 3 + j * 32)) * 256 + CInt(buf(2 * i + 2 + j * 32))
-                If CInt(buf(2 * i + 3 + j * 32)) > 127 Then
+                AInp(j, i + 6) = CInt(buf(2 * i + 3 + j * DLZZAZ)) * 256 + CInt(buf(2 * i + 2 + j * DLZZAZ))
+                If CInt(buf(2 * i + 3 + j * DLZZAZ)) > 127 Then
                     AInp(j, i + 6) = AInp(j, i + 6) - 65536
                 End If
 
@@ -565,19 +565,19 @@ Public Class frmWelrivex
             End While
             'D Input dbx
             DInp(j, 4) = False
-            If (buf(14 + j * 32) And &H1) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H1) <> 0 Then
                 DInp(j, 4) = True
             End If
             DInp(j, 5) = False
-            If (buf(14 + j * 32) And &H2) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H2) <> 0 Then
                 DInp(j, 5) = True
             End If
             DInp(j, 6) = False
-            If (buf(14 + j * 32) And &H4) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H4) <> 0 Then
                 DInp(j, 6) = True
             End If
             DInp(j, 7) = False
-            If (buf(14 + j * 32) And &H8) <> 0 Then
+            If (buf(14 + j * DLZZAZ) And &H8) <> 0 Then
                 DInp(j, 7) = True
             End If
             j = j + 1
@@ -599,65 +599,65 @@ Public Class frmWelrivex
 
     Sub NacitajDAT(ByRef buf() As Byte)
         Dim i As Integer
-        Dim bbb(31) As Byte
+        Dim bbb(DLZZAZ - 1) As Byte
         For k As Integer = 0 To 5
             ' meno AI
-            For i = 0 To 31
+            For i = 0 To DLZZAZ - 1
                 bbb(i) = CByte(AscW(" "))
             Next
 
             i = 0
-            While buf((10 + k * 12) * 32 + i) <> 0
-                bbb(i) = buf((10 + k * 12) * 32 + i)
+            While buf((10 + k * 12) * DLZZAZ + i) <> 0
+                bbb(i) = buf((10 + k * 12) * DLZZAZ + i)
                 i = i + 1
             End While
 
             MenoAI(k) = Trim(System.Text.Encoding.UTF7.GetString(bbb))
             ' FyzJedn
-            For i = 0 To 31
+            For i = 0 To DLZZAZ - 1
                 bbb(i) = CByte(AscW(" "))
             Next
 
             i = 0
-            While buf((11 + k * 12) * 32 + i) <> 0
-                bbb(i) = buf((11 + k * 12) * 32 + i)
+            While buf((11 + k * 12) * DLZZAZ + i) <> 0
+                bbb(i) = buf((11 + k * 12) * DLZZAZ + i)
                 i = i + 1
             End While
 
             FyzJedn(k) = Trim(System.Text.Encoding.UTF7.GetString(bbb))
             ' AOd
-            For i = 0 To 31
+            For i = 0 To DLZZAZ - 1
                 bbb(i) = 0
             Next
             i = 0
             Do
-                bbb(i) = buf((12 + k * 12) * 32 + i)
+                bbb(i) = buf((12 + k * 12) * DLZZAZ + i)
                 i = i + 1
-            Loop Until (buf((12 + k * 12) * 32 + i - 1) = 0)
+            Loop Until (buf((12 + k * 12) * DLZZAZ + i - 1) = 0)
 
             AOd(k) = CStr(System.Text.Encoding.UTF7.GetString(bbb))
             ' ADo
-            For i = 0 To 31
+            For i = 0 To DLZZAZ - 1
                 bbb(i) = 0
             Next
             i = 0
             Do
-                bbb(i) = buf((13 + k * 12) * 32 + i)
+                bbb(i) = buf((13 + k * 12) * DLZZAZ + i)
                 i = i + 1
-            Loop Until (buf((13 + k * 12) * 32 + i - 1) = 0)
+            Loop Until (buf((13 + k * 12) * DLZZAZ + i - 1) = 0)
 
 
             ADo(k) = CStr(System.Text.Encoding.UTF7.GetString(bbb))
 
             ' decimal place
-            For i = 0 To 31
+            For i = 0 To DLZZAZ - 1
                 bbb(i) = 0
             Next
             i = 0
             Do
-                bbb(i) = buf((14 + k * 12) * 32 + i)
+                bbb(i) = buf((14 + k * 12) * DLZZAZ + i)
                 i = i + 1
-            Loop Until (buf((14 + k * 12) * 32 + i - 1) = 0)
+            Loop Until (buf((14 + k * 12) * DLZZAZ + i - 1) = 0)
 
 
             DecPlace(k) = CInt(System.Text.Encoding.UTF7.GetString(bbb))
@@ -774,10 +774,10 @@ Public Class frmWelrivex
         Timer2.Enabled = False
 
         ' Verzia 1.01 pre DBA
-        If (Ethernet = True) And (Sprava(0) = 2) And (Sprava(1) = 53) Then
+        If (Ethernet = True) And (Sprava(0) = STX) And (Sprava(1) = CMDREADDATA) Then
 
-            If CitSub = 1 Or CitSub = 3 Then
-                j = WelrivexSubDlz * 32 + 2
+            If CitSub = TSDBA Or CitSub = TSDBX Then
+                j = WelrivexSubDlz * DLZZAZ + 2
             Else
                 j = 11202
             End If
@@ -789,7 +789,7 @@ Public Class frmWelrivex
             sumaint = sumaint + CInt(Sprava(i))
         Next
         suma = CByte(sumaint Mod 256)
-        If Sprava(0) = 2 And Sprava(j) = suma Then
+        If Sprava(0) = STX And Sprava(j) = suma Then
             PocOpakRS232 = 0
 
             If DlzOdp <= 35 Then
@@ -803,7 +803,7 @@ Public Class frmWelrivex
             Dim datumR As String
 
             Select Case Sprava(1)
-                Case 48 ' $30 48 dba
+                Case CMDDIR ' $30 48 dba
                     If Sprava(2) = 0 Then
                         GoTo 10 ' ziadne súbory dba na paměti welrivex-u
                     End If
@@ -828,8 +828,8 @@ Public Class frmWelrivex
                     ListView1.Items.AddRange(New ListViewItem() {pole})
                     PocSub = PocSub + 1
                     lblPocSub.Text = TextCH(60) & PocSub.ToString
-                    OutBuf(0) = 2
-                    OutBuf(1) = 49
+                    OutBuf(0) = STX
+                    OutBuf(1) = CMDNEXTDIR
                     DlzOdp = 35
                     If Ethernet Then
                         NetworkSumaAWrite(3)
@@ -839,7 +839,7 @@ Public Class frmWelrivex
                     End If
 
 
-                Case 64 ' $40 @ bmp
+                Case CMDDIRB ' $40 @ bmp
 
                     If Sprava(2) = 44 Then
                         GoTo 10 ' nie su ziaden subor BMP v sarecu
@@ -870,8 +870,8 @@ Public Class frmWelrivex
                     PocSub = PocSub + 1
                     lblPocSub.Text = TextCH(60) & PocSub.ToString
 
-                    OutBuf(0) = 2
-                    OutBuf(1) = 65
+                    OutBuf(0) = STX
+                    OutBuf(1) = CMDNEXTDIRB
                     DlzOdp = 35
                     If Ethernet Then
                         NetworkSumaAWrite(3)
@@ -879,7 +879,7 @@ Public Class frmWelrivex
                         SerialPort1.ReceivedBytesThreshold = DlzOdp
                         SerialPort1SumaAWrite(3)
                     End If
-                Case 49 ' $31 1 dba
+                Case CMDNEXTDIR ' $31 1 dba
                     If Sprava(2) = 0 Then
                         Povolbtn()
                         GoTo 10 ' koniec zisťovania udajov súborov DBA v welrivex-i
@@ -906,8 +906,8 @@ Public Class frmWelrivex
                     ListView1.Items.AddRange(New ListViewItem() {pole})
                     PocSub = PocSub + 1
                     lblPocSub.Text = TextCH(60) & PocSub.ToString
-                    OutBuf(0) = 2
-                    OutBuf(1) = 49
+                    OutBuf(0) = STX
+                    OutBuf(1) = CMDNEXTDIR
                     DlzOdp = 35
                     If Ethernet Then
                         NetworkSumaAWrite(3)
@@ -916,7 +916,7 @@ Public Class frmWelrivex
                         SerialPort1SumaAWrite(3)
                     End If
 
-                Case 65 ' $41 A bmp ++
+                Case CMDNEXTDIRB ' $41 A bmp ++
                     If Sprava(2) = 0 Then
                         Povolbtn()
                         GoTo 10 ' koniec zisťovania udajov súborov BMP v welrivex
@@ -944,8 +944,8 @@ Public Class frmWelrivex
                     ListView1.Items.AddRange(New ListViewItem() {pole})
                     PocSub = PocSub + 1
                     lblPocSub.Text = TextCH(60) & PocSub.ToString
-                    OutBuf(0) = 2
-                    OutBuf(1) = 65
+                    OutBuf(0) = STX
+                    OutBuf(1) = CMDNEXTDIRB
                     DlzOdp = 35
                     If Ethernet Then
                         NetworkSumaAWrite(3)
@@ -953,14 +953,14 @@ Public Class frmWelrivex
                         SerialPort1.ReceivedBytesThreshold = DlzOdp
                         SerialPort1SumaAWrite(3)
                     End If
-                Case 50 ' $32 2 dba
-                    If Sprava(2) = 6 Then
-                        OutBuf(0) = 2
-                        OutBuf(1) = 53
+                Case CMDSFDBA ' $32 2 dba
+                    If Sprava(2) = ACK Then
+                        OutBuf(0) = STX
+                        OutBuf(1) = CMDREADDATA
                         RecNum = 0
 
                         If Ethernet Then
-                            DlzOdp = 2 + 32 * WelrivexSubDlz + 1 '+1 na delicku sumu '32 welrivex subor
+                            DlzOdp = 2 + DLZZAZ * WelrivexSubDlz + 1 '+1 na delicku sumu '32 welrivex subor
                             OutBuf(2) = CByte(WelrivexSubDlz Mod 256)
                             OutBuf(3) = CByte(WelrivexSubDlz \ 256)
                             OutBuf(4) = 0
@@ -980,13 +980,13 @@ Public Class frmWelrivex
                         Povolbtn()
                         GoTo 10 ' chyba pri čítaní súboru DBA v Welrivex-i
                     End If
-                Case 51 ' $32 3 dba
-                    If Sprava(2) = 6 Then
-                        OutBuf(0) = 2
-                        OutBuf(1) = 53
+                Case CMDSFDBX ' $32 3 dba
+                    If Sprava(2) = ACK Then
+                        OutBuf(0) = STX
+                        OutBuf(1) = CMDREADDATA
                         RecNum = 0
                         If Ethernet Then
-                            DlzOdp = 2 + 32 * WelrivexSubDlz + 1 '+1
+                            DlzOdp = 2 + DLZZAZ * WelrivexSubDlz + 1 '+1
                             OutBuf(2) = CByte(WelrivexSubDlz Mod 256)
                             OutBuf(3) = CByte(WelrivexSubDlz \ 256)
                             OutBuf(4) = 0
@@ -1006,10 +1006,10 @@ Public Class frmWelrivex
                         Povolbtn()
                         GoTo 10
                     End If
-                Case 52 ' $32 4 dat
-                    If Sprava(2) = 6 Then
-                        OutBuf(0) = 2
-                        OutBuf(1) = 53
+                Case CMDSFDAT ' $32 4 dat
+                    If Sprava(2) = ACK Then
+                        OutBuf(0) = STX
+                        OutBuf(1) = CMDREADDATA
                         RecNum = 0
                         If Ethernet Then
                             ' Len vo vysielani bloku vznikla chyba. subor DAT ma 11200 bajtov plus delicku sumu, to je spolu 11201 bajtov
@@ -1034,15 +1034,15 @@ Public Class frmWelrivex
                         Povolbtn()
                         GoTo 10 ' chyba pri čítaní súboru DAT v Welrivex-i
                     End If
-                Case 66 ' $41 a+ 2 bmp
-                    If Sprava(2) = 6 Then
-                        OutBuf(0) = 2
-                        OutBuf(1) = 69
+                Case CMDSFBMP ' $41 a+ 2 bmp
+                    If Sprava(2) = ACK Then
+                        OutBuf(0) = STX
+                        OutBuf(1) = CMDREADB
                         RecNum = 0
                         pocblokvdat = 0
                         Dim jSd As Integer
                         If Ethernet Then
-                            jSd = (WelrivexSubDlz \ 32) + 1 ' ostáva nula pri celistveho delenia
+                            jSd = (WelrivexSubDlz \ DLZZAZ) + 1 ' ostáva nula pri celistveho delenia
                             DlzOdp = WelrivexSubDlz + 3
                             OutBuf(2) = CByte(jSd Mod 256)
                             OutBuf(3) = CByte(jSd \ 256)
@@ -1064,13 +1064,13 @@ Public Class frmWelrivex
                         Povolbtn()
                         GoTo 10 ' chyba pri čítaní súboru BMP v Welrivex-i
                     End If
-                Case 63
-                    If Sprava(2) = 6 Then
+                Case CMDDELFILE
+                    If Sprava(2) = ACK Then
                         IndexSelFiles = IndexSelFiles + 1
                         If PocetSelFiles - IndexSelFiles <> 0 Then
                             WelrivexSubDlz = SelFiles(IndexSelFiles, 1)
-                            OutBuf(0) = 2
-                            OutBuf(1) = 63
+                            OutBuf(0) = STX
+                            OutBuf(1) = CMDDELFILE
                             MenoSuboruPS = SelFiles(IndexSelFiles, 0)
                             Meno2OutBuf(MenoSuboruPS)
                             DlzOdp = 4 '3+1 suma
@@ -1091,13 +1091,13 @@ Public Class frmWelrivex
                         Povolbtn()
                         GoTo 10 ' chyba pri zmazani DBA v Welrivex-i
                     End If
-                Case 79 ' $4f zmazanie bmp
-                    If Sprava(2) = 6 Then
+                Case CMDDELB ' $4f zmazanie bmp
+                    If Sprava(2) = ACK Then
                         IndexSelFiles = IndexSelFiles + 1
                         If PocetSelFiles - IndexSelFiles <> 0 Then
                             WelrivexSubDlz = SelFiles(IndexSelFiles, 1)
-                            OutBuf(0) = 2
-                            OutBuf(1) = 79
+                            OutBuf(0) = STX
+                            OutBuf(1) = CMDDELB
                             MenoSuboruPS = SelFiles(IndexSelFiles, 0)
                             Meno2OutBuf(MenoSuboruPS)
                             DlzOdp = 4 '3+1 suma
@@ -1117,16 +1117,16 @@ Public Class frmWelrivex
                         Povolbtn()
                         GoTo 10 ' chyba pri zmazani BMP v Welrivex-i
                     End If
-                Case 53 ' $35 5 dba hlavne blok(32)
+                Case CMDREADDATA ' $35 5 dba hlavne blok(32)
                     ' Reakcia na vyziadany blok (32 bytes) DBA
                     ' posielam vyzvu na novy blok
                     If ZrusCom Then
                         GoTo 10
                     End If
                     Select Case CitSub
-                        Case 1  ' Nacitam DBA subor
+                        Case TSDBA  ' Nacitam DBA subor
                             If Ethernet Then
-                                Buffer.BlockCopy(Sprava, 2, bufnadat, 0, WelrivexSubDlz * 32)
+                                Buffer.BlockCopy(Sprava, 2, bufnadat, 0, WelrivexSubDlz * DLZZAZ)
                                 If FuncOpen Then
                                     NacitajDBA(bufnadat, WelrivexSubDlz)
                                     PV = WelrivexSubDlz
@@ -1142,31 +1142,31 @@ Public Class frmWelrivex
                                     RSNameDBX = Replace(MenoSuboruPS, ".dba", ".dbx")
                                     MenoSuboruDBX = RSNameDBX
 
-                                    OutBuf(0) = 2
-                                    OutBuf(1) = 51
+                                    OutBuf(0) = STX
+                                    OutBuf(1) = CMDSFDBX
                                     Meno2OutBuf(RSNameDBX)
                                     DlzOdp = 4
-                                    CitSub = 3
+                                    CitSub = TSDBX
                                     NetworkSumaAWrite(35)
                                 Else ' DAT súbor
                                     ReDim bufnadat(11200 - 1)
                                     Dim RSNameDAT As String
                                     RSNameDAT = Replace(MenoSuboruPS, ".dba", ".dat")
                                     MenoSuboruDAT = RSNameDAT
-                                    OutBuf(0) = 2
-                                    OutBuf(1) = 52
+                                    OutBuf(0) = STX
+                                    OutBuf(1) = CMDSFDAT
                                     Meno2OutBuf(RSNameDAT)
                                     DlzOdp = 4
-                                    CitSub = 2
+                                    CitSub = TSDAT
                                     NetworkSumaAWrite(35)
                                 End If
 
                             Else
-                                If WelrivexSubDlz - RecNum >= 32 Then
-                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * 32, 32 * 32)
-                                    RecNum = RecNum + 32
+                                If WelrivexSubDlz - RecNum >= POCZAZBL Then
+                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * DLZZAZ, POCZAZBL * DLZZAZ)
+                                    RecNum = RecNum + POCZAZBL
                                 Else
-                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * 32, (WelrivexSubDlz - RecNum) * 32)
+                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * DLZZAZ, (WelrivexSubDlz - RecNum) * DLZZAZ)
                                     RecNum = WelrivexSubDlz
                                 End If
                                 If FuncOpen Then
@@ -1199,11 +1199,11 @@ Public Class frmWelrivex
                                         RSNameDBX = Replace(MenoSuboruPS, ".dba", ".dbx")
                                         MenoSuboruDBX = RSNameDBX
 
-                                        OutBuf(0) = 2
-                                        OutBuf(1) = 51
+                                        OutBuf(0) = STX
+                                        OutBuf(1) = CMDSFDBX
                                         Meno2OutBuf(RSNameDBX)
                                         DlzOdp = 4
-                                        CitSub = 3
+                                        CitSub = TSDBX
                                         SerialPort1.ReceivedBytesThreshold = DlzOdp
                                         SerialPort1SumaAWrite(35)
                                     Else
@@ -1212,17 +1212,17 @@ Public Class frmWelrivex
                                         Dim RSNameDAT As String
                                         RSNameDAT = Replace(MenoSuboruPS, ".dba", ".dat")
                                         MenoSuboruDAT = RSNameDAT
-                                        OutBuf(0) = 2
-                                        OutBuf(1) = 52
+                                        OutBuf(0) = STX
+                                        OutBuf(1) = CMDSFDAT
                                         Meno2OutBuf(RSNameDAT)
                                         DlzOdp = 4
-                                        CitSub = 2
+                                        CitSub = TSDAT
                                         SerialPort1.ReceivedBytesThreshold = DlzOdp
                                         SerialPort1SumaAWrite(35)
                                     End If
                                 Else
-                                    OutBuf(0) = 2
-                                    OutBuf(1) = 53
+                                    OutBuf(0) = STX
+                                    OutBuf(1) = CMDREADDATA
                                     OutBuf(2) = CByte((RecNum Mod 256) + 1)
                                     OutBuf(3) = CByte(RecNum \ 256)
                                     OutBuf(4) = 0
@@ -1232,9 +1232,9 @@ Public Class frmWelrivex
                                     SerialPort1SumaAWrite(7)
                                 End If
                             End If
-                        Case 3 ' Nacitam DBX subor
+                        Case TSDBX ' Nacitam DBX subor
                             If Ethernet Then
-                                Buffer.BlockCopy(Sprava, 2, bufnadat, 0, WelrivexSubDlz * 32)
+                                Buffer.BlockCopy(Sprava, 2, bufnadat, 0, WelrivexSubDlz * DLZZAZ)
                                 If FuncOpen Then
                                     NacitajDBX(bufnadat, WelrivexSubDlz)
                                     PV = WelrivexSubDlz
@@ -1247,20 +1247,20 @@ Public Class frmWelrivex
                                 Dim RSNameDAT As String
                                 RSNameDAT = Replace(MenoSuboruPS, ".dba", ".dat")
                                 MenoSuboruDAT = RSNameDAT
-                                OutBuf(0) = 2
-                                OutBuf(1) = 52
+                                OutBuf(0) = STX
+                                OutBuf(1) = CMDSFDAT
                                 Meno2OutBuf(RSNameDAT)
                                 DlzOdp = 4
-                                CitSub = 2
+                                CitSub = TSDAT
                                 NetworkSumaAWrite(35)
 
                             Else
 
-                                If WelrivexSubDlz - RecNum >= 32 Then
-                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * 32, 32 * 32)
-                                    RecNum = RecNum + 32
+                                If WelrivexSubDlz - RecNum >= POCZAZBL Then
+                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * DLZZAZ, POCZAZBL * DLZZAZ)
+                                    RecNum = RecNum + POCZAZBL
                                 Else
-                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * 32, (WelrivexSubDlz - RecNum) * 32)
+                                    Buffer.BlockCopy(Sprava, 2, bufnadat, RecNum * DLZZAZ, (WelrivexSubDlz - RecNum) * DLZZAZ)
                                     RecNum = WelrivexSubDlz
                                 End If
                                 If FuncOpen Then
@@ -1285,16 +1285,16 @@ Public Class frmWelrivex
                                     Dim RSNameDAT As String
                                     RSNameDAT = Replace(MenoSuboruPS, ".dba", ".dat")
                                     MenoSuboruDAT = RSNameDAT
-                                    OutBuf(0) = 2
-                                    OutBuf(1) = 52
+                                    OutBuf(0) = STX
+                                    OutBuf(1) = CMDSFDAT
                                     Meno2OutBuf(RSNameDAT)
                                     DlzOdp = 4
-                                    CitSub = 2
+                                    CitSub = TSDAT
                                     SerialPort1.ReceivedBytesThreshold = DlzOdp
                                     SerialPort1SumaAWrite(35)
                                 Else
-                                    OutBuf(0) = 2
-                                    OutBuf(1) = 53
+                                    OutBuf(0) = STX
+                                    OutBuf(1) = CMDREADDATA
                                     OutBuf(2) = CByte((RecNum Mod 256) + 1)
                                     OutBuf(3) = CByte(RecNum \ 256)
                                     OutBuf(4) = 0
@@ -1304,21 +1304,21 @@ Public Class frmWelrivex
                                     SerialPort1SumaAWrite(7)
                                 End If
                             End If
-                        Case 2 ' nacitanie DAT-súboru
+                        Case TSDAT ' nacitanie DAT-súboru
                             If Ethernet Then
                                 Buffer.BlockCopy(Sprava, 2, bufnadat, 0, 11200) 'pozor  11200=350*32
-                                pocblokvdat = 350
+                                pocblokvdat = DLZDAT
                             Else
-                                If 350 - pocblokvdat >= 32 Then
-                                    Buffer.BlockCopy(Sprava, 2, bufnadat, pocblokvdat * 32, 1024)
-                                    pocblokvdat = pocblokvdat + 32
+                                If DLZDAT - pocblokvdat >= POCZAZBL Then
+                                    Buffer.BlockCopy(Sprava, 2, bufnadat, pocblokvdat * DLZZAZ, POCZAZBL * DLZZAZ)
+                                    pocblokvdat = pocblokvdat + POCZAZBL
                                 Else
-                                    Buffer.BlockCopy(Sprava, 2, bufnadat, pocblokvdat * 32, (350 - pocblokvdat) * 32)
-                                    pocblokvdat = 350
+                                    Buffer.BlockCopy(Sprava, 2, bufnadat, pocblokvdat * DLZZAZ, (DLZDAT - pocblokvdat) * DLZZAZ)
+                                    pocblokvdat = DLZDAT
                                 End If
 
                             End If
-                            If pocblokvdat >= 350 Then
+                            If pocblokvdat >= DLZDAT Then
                                 If FuncOpen Then
                                     NacitajDAT(bufnadat)
                                     ZdrojDat = 1
@@ -1342,13 +1342,13 @@ Public Class frmWelrivex
 
                                     If PocetSelFiles - IndexSelFiles <> 0 Then
                                         WelrivexSubDlz = SelFiles(IndexSelFiles, 1)
-                                        ReDim bufnadat(WelrivexSubDlz * 32 - 1)
-                                        OutBuf(0) = 2
-                                        OutBuf(1) = 50
+                                        ReDim bufnadat(WelrivexSubDlz * DLZZAZ - 1)
+                                        OutBuf(0) = STX
+                                        OutBuf(1) = CMDSFDBA
                                         MenoSuboruPS = SelFiles(IndexSelFiles, 0)
                                         Meno2OutBuf(MenoSuboruPS)
                                         DlzOdp = 4
-                                        CitSub = 1
+                                        CitSub = TSDBA
                                         If Ethernet Then
                                             NetworkSumaAWrite(35)
                                         Else
@@ -1360,8 +1360,8 @@ Public Class frmWelrivex
                                     End If
                                 End If
                             Else
-                                OutBuf(0) = 2
-                                OutBuf(1) = 53
+                                OutBuf(0) = STX
+                                OutBuf(1) = CMDREADDATA
                                 OutBuf(2) = CByte((pocblokvdat Mod 256) + 1)
                                 OutBuf(3) = CByte(pocblokvdat \ 256)
                                 OutBuf(4) = 0
@@ -1372,19 +1372,19 @@ Public Class frmWelrivex
 
                             End If
                     End Select
-                Case 69 ' $45 e+ 4 welrivex
+                Case CMDREADB ' $45 e+ 4 welrivex
                     If Not ZrusCom Then
                         If Ethernet Then
                             Buffer.BlockCopy(Sprava, 2, bufnadat, 0, WelrivexSubDlz)
-                            pocblokvdat = CInt(WelrivexSubDlz / 32 / 32 + 1)
+                            pocblokvdat = CInt(WelrivexSubDlz / POCZAZBL / DLZZAZ + 1)
                         Else
-                            Buffer.BlockCopy(Sprava, 2, bufnadat, pocblokvdat * 32 * 32, 1024)
+                            Buffer.BlockCopy(Sprava, 2, bufnadat, pocblokvdat * POCZAZBL * DLZZAZ, POCZAZBL * DLZZAZ)
                             pocblokvdat = pocblokvdat + 1
                             lblPriebehMeno.Text = TextCH(65) & MenoSuboruPS & "     (" & (IndexSelFiles + 1).ToString & "/" & PocetSelFiles.ToString & ")"
-                            lblPriebeh.Text = CStr(CInt(100 * pocblokvdat * 32 * 32 / WelrivexSubDlz)) & "%"
-                            pbPriebeh.Value = CInt(100 * pocblokvdat * 32 * 32 / WelrivexSubDlz)
+                            lblPriebeh.Text = CStr(CInt(100 * pocblokvdat * POCZAZBL * DLZZAZ / WelrivexSubDlz)) & "%"
+                            pbPriebeh.Value = CInt(100 * pocblokvdat * POCZAZBL * DLZZAZ / WelrivexSubDlz)
                         End If
-                        If pocblokvdat * 32 * 32 >= WelrivexSubDlz Then
+                        If pocblokvdat * POCZAZBL * DLZZAZ >= WelrivexSubDlz Then
                             ' subor BMP je nacitany, ulozi sa iba jeho dlzka
                             Dim bufSub(WelrivexSubDlz - 1) As Byte
                             Buffer.BlockCopy(bufnadat, 0, bufSub, 0, WelrivexSubDlz)
@@ -1393,9 +1393,9 @@ Public Class frmWelrivex
                             If PocetSelFiles - IndexSelFiles <> 0 Then
                                 WelrivexSubDlz = SelFiles(IndexSelFiles, 1)
                                 ' The next file gets a buffer for its own size, as the first did.
-                                ReDim bufnadat(WelrivexSubDlz * 32 - 1)
-                                OutBuf(0) = 2
-                                OutBuf(1) = 66
+                                ReDim bufnadat(WelrivexSubDlz * DLZZAZ - 1)
+                                OutBuf(0) = STX
+                                OutBuf(1) = CMDSFBMP
                                 MenoSuboruPS = SelFiles(IndexSelFiles, 0)
                                 Meno2OutBuf(MenoSuboruPS)
                                 DlzOdp = 4
@@ -1410,14 +1410,14 @@ Public Class frmWelrivex
                                 Povolbtn()
                             End If
                         Else
-                            OutBuf(0) = 2
-                            OutBuf(1) = 69
-                            OutBuf(2) = CByte(((pocblokvdat * 32) Mod 256) + 1)
-                            OutBuf(3) = CByte((pocblokvdat * 32) \ 256)
+                            OutBuf(0) = STX
+                            OutBuf(1) = CMDREADB
+                            OutBuf(2) = CByte(((pocblokvdat * POCZAZBL) Mod 256) + 1)
+                            OutBuf(3) = CByte((pocblokvdat * POCZAZBL) \ 256)
                             OutBuf(4) = 0
                             OutBuf(5) = 0
                             If Ethernet Then
-                                DlzOdp = 2097152
+                                DlzOdp = ETHBLOK
                                 NetworkSumaAWrite(7)
                             Else
                                 SerialPort1.ReceivedBytesThreshold = DlzOdp
