@@ -3,7 +3,7 @@ Partial Public Class Form1
 
     Public Sub Kresli()
 
-        Dim ByOdt(PocAI) As Single
+        Dim HodnotaCasCiara(PocAI) As Single
         Dim YAlarm1(PocAI) As Integer
         Dim YAlarm2(PocAI) As Integer
 
@@ -14,7 +14,7 @@ Partial Public Class Form1
         Dim posX1 As Long
         Dim posyA As Long
         Dim posyA1 As Long
-        Dim PocetVzosocV As Long
+        Dim PocetSekund As Long
         Dim poz As Long
         Dim hodnota As Integer
 
@@ -226,12 +226,12 @@ Partial Public Class Form1
                             xg.DrawString(Format(cas(zac), "d.M.yyyy, H:mm:ss"), FntVelmiMaly, brshCierny, posX1 + 2, PictureBox1.Height - 15)
 
                             For i = zac + krok To kon Step krok
-                                PocetVzosocV = DateDiff(DateInterval.Second, cas(zac), cas(i))
+                                PocetSekund = DateDiff(DateInterval.Second, cas(zac), cas(i))
                                 ' X comes from elapsed seconds, not the sample index, so uneven
                                 ' sampling keeps real time spacing. For example, with SirX 1000,
                                 ' CelyCas 3600 and a sample at 1800 s, x is 1800 * 959 / 3600 +
                                 ' 50, about 530.
-                                posX = PocetVzosocV * (SirX - 1 - 40) / CelyCas + ZacX + 40
+                                posX = PocetSekund * (SirX - 1 - 40) / CelyCas + ZacX + 40
 
                                 posyA = (AInp(i, p) - KOd(p)) * (2 - SirYA + 2) / (KDo(p) - KOd(p)) + ZacY + SirYA - 2
                                 If posyA < ZacY + 2 Then posyA = ZacY + 2
@@ -247,8 +247,8 @@ Partial Public Class Form1
                             ' advances only after the last selected analog channel, meaning
                             ' channel 6 or one with no selected channel after it.
                             PocetPlat = 0
-                            For KRO As Integer = j To 5
-                                If kan(KRO) = True Then
+                            For dalsi As Integer = j To 5
+                                If kan(dalsi) = True Then
                                     PocetPlat = PocetPlat + 1
                                 End If
                             Next
@@ -301,9 +301,9 @@ Partial Public Class Form1
 
                             If JeCasCiara = True And i = IndexCasCiara Then
                                 If ZdrojDat = 3 Then
-                                    ByOdt(p) = AInp(i, p)
+                                    HodnotaCasCiara(p) = AInp(i, p)
                                 Else
-                                    ByOdt(p) = PrepocitajNaS(AInp(i, p), p)
+                                    HodnotaCasCiara(p) = PrepocitajNaS(AInp(i, p), p)
                                 End If
 
                                 ' The cursor value label is drawn at mid-height of its strip.
@@ -314,8 +314,8 @@ Partial Public Class Form1
                             ' *** telo ***
                             For i = zac + krok To kon Step krok
 
-                                PocetVzosocV = DateDiff(DateInterval.Second, cas(zac), cas(i))
-                                posX = PocetVzosocV * (SirX - 1 - 40) / CelyCas + ZacX + 40
+                                PocetSekund = DateDiff(DateInterval.Second, cas(zac), cas(i))
+                                posX = PocetSekund * (SirX - 1 - 40) / CelyCas + ZacX + 40
 
                                 posyA = (AInp(i, p) - KOd(p)) * (2 - SirYA + 2) / (KDo(p) - KOd(p)) + ZacY + SirYA - 2
                                 If posyA < ZacY + 2 Then posyA = ZacY + 2
@@ -342,9 +342,9 @@ Partial Public Class Form1
 
                                 If JeCasCiara = True And i = IndexCasCiara Then
                                     If ZdrojDat = 3 Then
-                                        ByOdt(p) = AInp(i, p)
+                                        HodnotaCasCiara(p) = AInp(i, p)
                                     Else
-                                        ByOdt(p) = PrepocitajNaS(AInp(i, p), p)
+                                        HodnotaCasCiara(p) = PrepocitajNaS(AInp(i, p), p)
                                     End If
                                     YIndexCas(p) = ZacY + SirYA / 2
                                 End If
@@ -373,8 +373,8 @@ Partial Public Class Form1
 
 
                         For i = zac + krok To kon Step krok
-                            PocetVzosocV = DateDiff(DateInterval.Second, cas(zac), cas(i))
-                            posX = PocetVzosocV * (SirX - 1 - 40) / CelyCas + ZacX + 40
+                            PocetSekund = DateDiff(DateInterval.Second, cas(zac), cas(i))
+                            posX = PocetSekund * (SirX - 1 - 40) / CelyCas + ZacX + 40
 
 
                             hodnota = DInp(i, p) * ROZSAH * -0.95
@@ -406,8 +406,8 @@ Partial Public Class Form1
 
 
                         For i = zac + krok To kon Step krok
-                            PocetVzosocV = DateDiff(DateInterval.Second, cas(zac), cas(i))
-                            posX = PocetVzosocV * (SirX - 1 - 40) / CelyCas + ZacX + 40
+                            PocetSekund = DateDiff(DateInterval.Second, cas(zac), cas(i))
+                            posX = PocetSekund * (SirX - 1 - 40) / CelyCas + ZacX + 40
 
                             hodnota = DOut(i, j - 11) * ROZSAH * -0.95
                             posyA = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2
@@ -470,17 +470,17 @@ Partial Public Class Form1
             If GrafySpolu = False Then
                 For o = 0 To 5
                     If kan(o) Then
-                        Dim VelkostPoleTextu As SizeF = xg.MeasureString(Format(ByOdt(o + posun(o)), FmtAi(o + posun(o))), FntMaly)
+                        Dim VelkostPoleTextu As SizeF = xg.MeasureString(Format(HodnotaCasCiara(o + posun(o)), FmtAi(o + posun(o))), FntMaly)
 
                         If IndexCasCiara + (kon - zac) * 0.2 > kon Then
 
 
                             xg.FillRectangle(brushRect, poz - VelkostPoleTextu.Width, YIndexCas(o + posun(o)), VelkostPoleTextu.Width, VelkostPoleTextu.Height)
-                            xg.DrawString(Format(ByOdt(o + posun(o)), FmtAi(o + posun(o))), FntMaly, brshCierny, poz - VelkostPoleTextu.Width, YIndexCas(o + posun(o)))
+                            xg.DrawString(Format(HodnotaCasCiara(o + posun(o)), FmtAi(o + posun(o))), FntMaly, brshCierny, poz - VelkostPoleTextu.Width, YIndexCas(o + posun(o)))
 
                         Else
                             xg.FillRectangle(brushRect, poz + 1, YIndexCas(o + posun(o)), VelkostPoleTextu.Width, VelkostPoleTextu.Height)
-                            xg.DrawString(Format(ByOdt(o + posun(o)), FmtAi(o + posun(o))), FntMaly, brshCierny, poz + 1, YIndexCas(o + posun(o)))
+                            xg.DrawString(Format(HodnotaCasCiara(o + posun(o)), FmtAi(o + posun(o))), FntMaly, brshCierny, poz + 1, YIndexCas(o + posun(o)))
                         End If
                     End If
 

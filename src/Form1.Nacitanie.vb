@@ -416,13 +416,13 @@ Partial Public Class Form1
                 frmWelrivex.NacitajDAT(bufdba)
                 fs.Close()
 
-                Dim xx As Integer
-                Dim repo As Integer
+                Dim pos1 As Integer
+                Dim dlzka As Integer
                 ' InStrRev gives the 1-based position of the last backslash or slash. For
-                ' "C:\dbf\a.dba", xx = 7 and the length is 12, so Right takes 5 characters: "a.dba".
-                xx = Math.Max(InStrRev(OpenFileDialog2.FileName, "\", -1, CompareMethod.Binary), InStrRev(OpenFileDialog2.FileName, "/")) 'DAJ POSLEDNY VYSKYT "\"
-                repo = Len(OpenFileDialog2.FileName)
-                MenoSuboru = Microsoft.VisualBasic.Right(OpenFileDialog2.FileName, repo - xx) ' ZISTI MENO SUBORU V KTOROM SA JE OBSAH
+                ' "C:\dbf\a.dba", pos1 = 7 and the length is 12, so Right takes 5 characters: "a.dba".
+                pos1 = Math.Max(InStrRev(OpenFileDialog2.FileName, "\", -1, CompareMethod.Binary), InStrRev(OpenFileDialog2.FileName, "/")) 'DAJ POSLEDNY VYSKYT "\"
+                dlzka = Len(OpenFileDialog2.FileName)
+                MenoSuboru = Microsoft.VisualBasic.Right(OpenFileDialog2.FileName, dlzka - pos1) ' ZISTI MENO SUBORU V KTOROM SA JE OBSAH
 
                 ' A value of 2 marks the data as coming from a disk file. NastavABAC then takes
                 ' the converting branch.

@@ -410,7 +410,7 @@ Partial Public Class Form1
         Return True
 
     End Function
-    Private Function VypocitajIndex(ByVal CasCiara As Integer) As Integer
+    Private Function VypocitajIndex(ByVal PolohaX As Integer) As Integer
         Dim pvCas As Long
         Dim ps, i, j, k As Long
 
@@ -423,7 +423,7 @@ Partial Public Class Form1
 
         ' -1 marks a click in the label column left of the plot. The click handler uses it to open
         ' the value panels instead of placing a cursor.
-        If CasCiara < k Then
+        If PolohaX < k Then
             Return -1
         End If
 
@@ -441,8 +441,8 @@ Partial Public Class Form1
 
             ' The first sample at or past the click is compared with the previous position k, and
             ' the nearer one is returned, which may be ps - krok.
-            If pvCas >= CasCiara Then
-                If Math.Abs(CasCiara - pvCas) > Math.Abs(CasCiara - k) Then
+            If pvCas >= PolohaX Then
+                If Math.Abs(PolohaX - pvCas) > Math.Abs(PolohaX - k) Then
                     Return ps - krok
                 Else
                     Return ps
@@ -472,7 +472,7 @@ Partial Public Class Form1
     End Sub
     Private Sub btnUlozData_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUlozData.Click
         Dim z, k As Integer
-        Dim CasS As String
+        Dim PovodneMeno As String
         Dim zac2, kon2 As Integer
         Dim sw As StreamWriter
         ' False means the CSV files start with no byte-order mark.
@@ -489,7 +489,7 @@ Partial Public Class Form1
         'uložil držanie času, a to obnovím na koniec
         z = zac
         k = kon
-        CasS = MenoSuboru
+        PovodneMeno = MenoSuboru
 
         stext = TextCH(40) & vbNewLine & TextCH(41)
         stitle = TextCH(42)
@@ -544,7 +544,7 @@ Partial Public Class Form1
             sw.Close()
         Else
             ' A cancelled dialog writes neither the settings nor the second file.
-            MenoSuboru = CasS
+            MenoSuboru = PovodneMeno
             Exit Sub
         End If
 
@@ -602,7 +602,7 @@ Partial Public Class Form1
         End If
 
         'Späť priradím meno súboru
-        MenoSuboru = CasS
+        MenoSuboru = PovodneMeno
         zac = z
         kon = k
     End Sub
@@ -977,7 +977,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnJazyk_Click(sender As Object, e As EventArgs) Handles btnJazyk.Click
-        Dim stream() As Byte = New Byte(1) {}
+        Dim bajty() As Byte = New Byte(1) {}
         Dim kodJazyka As String
 
         If Jazyk = JazykSlovensky Then
@@ -986,14 +986,14 @@ Partial Public Class Form1
             kodJazyka = "EN"
             ' UTF-7 writes these ASCII letters unchanged, so lang.def holds the two bytes EN or
             ' SK.
-            stream = System.Text.Encoding.UTF7.GetBytes(kodJazyka)
-            My.Computer.FileSystem.WriteAllBytes(aplikDir + "\lang.def", stream, False)
+            bajty = System.Text.Encoding.UTF7.GetBytes(kodJazyka)
+            My.Computer.FileSystem.WriteAllBytes(aplikDir + "\lang.def", bajty, False)
         Else
             Jazyk = JazykSlovensky
             btnJazyk.Image = My.Resources.SF
             kodJazyka = "SK"
-            stream = System.Text.Encoding.UTF7.GetBytes(kodJazyka)
-            My.Computer.FileSystem.WriteAllBytes(aplikDir + "\lang.def", stream, False)
+            bajty = System.Text.Encoding.UTF7.GetBytes(kodJazyka)
+            My.Computer.FileSystem.WriteAllBytes(aplikDir + "\lang.def", bajty, False)
         End If
         Texty.PrehodTexty()
     End Sub

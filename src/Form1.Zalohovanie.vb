@@ -154,7 +154,7 @@ Partial Public Class Form1
 
     Private Sub Zalohuj()
         Dim pom As Integer
-        Dim ArrFile As IO.FileInfo
+        Dim InfoSuboru As IO.FileInfo
         Dim ok As Boolean
 
         ' While other communication runs, nothing is backed up and no time is stored, so the check
@@ -185,8 +185,8 @@ Partial Public Class Form1
             PocetSelFiles = 1
             ok = My.Computer.FileSystem.FileExists(pracDir + "\dbf\" + SelFiles(0, 0))
             If ok Then
-                ArrFile = My.Computer.FileSystem.GetFileInfo(pracDir + "\dbf\" + SelFiles(0, 0))
-                pom = ArrFile.Length
+                InfoSuboru = My.Computer.FileSystem.GetFileInfo(pracDir + "\dbf\" + SelFiles(0, 0))
+                pom = InfoSuboru.Length
             End If
             ' A file is skipped when its local copy holds 32 bytes per record. For example, 100
             ' records must give 3200 bytes, or the file is read again.

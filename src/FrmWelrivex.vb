@@ -224,7 +224,7 @@ Public Class frmWelrivex
     Sub StartCitDBAEth()
         Dim b As Integer '  Byte
         Dim pocesum As Integer
-        Dim menoVP As Byte
+        Dim poslednyBajt As Byte
         Dim porovnD As Integer
         If PocetSelFiles = 0 Then
             Exit Sub
@@ -310,13 +310,13 @@ Public Class frmWelrivex
                 Loop Until porovnD > 5000 OrElse pocesum >= WelrivexSubDlz * DLZZAZ + 3
                 networkStream.Read(Sprava, 0, pocesum)
                 If porovnD > 5000 Then
-                    menoVP = Sprava(pocesum - 1)
+                    poslednyBajt = Sprava(pocesum - 1)
                     Sprava(pocesum - 1) = 0
                     Do
                         Sprava(pocesum) = 0
                         pocesum = pocesum + 1
                     Loop While pocesum < WelrivexSubDlz * DLZZAZ + 3
-                    Sprava(pocesum - 1) = menoVP
+                    Sprava(pocesum - 1) = poslednyBajt
                 End If
                 SpracujSpravu()
             End If
@@ -430,11 +430,11 @@ Public Class frmWelrivex
 
 
     End Sub
-    Sub StartCitDBA232(akcia As Integer, ijd As Boolean)
+    Sub StartCitDBA232(akcia As Integer, otvorit As Boolean)
         If PocetSelFiles = 0 Then
             Exit Sub
         End If
-        FuncOpen = ijd
+        FuncOpen = otvorit
         Zakazbtn()
         IndexSelFiles = 0
         WelrivexSubDlz = SelFiles(0, 1)
@@ -451,7 +451,7 @@ Public Class frmWelrivex
         SerialPort1SumaAWrite(35)
     End Sub
 
-    Private Sub UrobSoSuborom(akcia As Integer, ijd As Boolean)
+    Private Sub UrobSoSuborom(akcia As Integer, otvorit As Boolean)
         Dim Detail As Object
         Dim MyItemCollection_Selected As ListView.SelectedListViewItemCollection
         MyItemCollection_Selected = ListView1.SelectedItems
@@ -461,7 +461,7 @@ Public Class frmWelrivex
             SelFiles(PocetSelFiles, 1) = Detail.SubItems(1).text
             PocetSelFiles = PocetSelFiles + 1
         Next
-        StartCitDBA232(akcia, ijd)
+        StartCitDBA232(akcia, otvorit)
     End Sub
 
     Sub NacitajDBA(ByRef buf() As Byte, ByRef dlz As Integer)
@@ -599,68 +599,68 @@ Public Class frmWelrivex
 
     Sub NacitajDAT(ByRef buf() As Byte)
         Dim i As Integer
-        Dim bbb(DLZZAZ - 1) As Byte
+        Dim bajty(DLZZAZ - 1) As Byte
         For k As Integer = 0 To 5
             ' meno AI
             For i = 0 To DLZZAZ - 1
-                bbb(i) = CByte(AscW(" "))
+                bajty(i) = CByte(AscW(" "))
             Next
 
             i = 0
             While buf((10 + k * 12) * DLZZAZ + i) <> 0
-                bbb(i) = buf((10 + k * 12) * DLZZAZ + i)
+                bajty(i) = buf((10 + k * 12) * DLZZAZ + i)
                 i = i + 1
             End While
 
-            MenoAI(k) = Trim(System.Text.Encoding.UTF7.GetString(bbb))
+            MenoAI(k) = Trim(System.Text.Encoding.UTF7.GetString(bajty))
             ' FyzJedn
             For i = 0 To DLZZAZ - 1
-                bbb(i) = CByte(AscW(" "))
+                bajty(i) = CByte(AscW(" "))
             Next
 
             i = 0
             While buf((11 + k * 12) * DLZZAZ + i) <> 0
-                bbb(i) = buf((11 + k * 12) * DLZZAZ + i)
+                bajty(i) = buf((11 + k * 12) * DLZZAZ + i)
                 i = i + 1
             End While
 
-            FyzJedn(k) = Trim(System.Text.Encoding.UTF7.GetString(bbb))
+            FyzJedn(k) = Trim(System.Text.Encoding.UTF7.GetString(bajty))
             ' AOd
             For i = 0 To DLZZAZ - 1
-                bbb(i) = 0
+                bajty(i) = 0
             Next
             i = 0
             Do
-                bbb(i) = buf((12 + k * 12) * DLZZAZ + i)
+                bajty(i) = buf((12 + k * 12) * DLZZAZ + i)
                 i = i + 1
             Loop Until (buf((12 + k * 12) * DLZZAZ + i - 1) = 0)
 
-            AOd(k) = CStr(System.Text.Encoding.UTF7.GetString(bbb))
+            AOd(k) = CStr(System.Text.Encoding.UTF7.GetString(bajty))
             ' ADo
             For i = 0 To DLZZAZ - 1
-                bbb(i) = 0
+                bajty(i) = 0
             Next
             i = 0
             Do
-                bbb(i) = buf((13 + k * 12) * DLZZAZ + i)
+                bajty(i) = buf((13 + k * 12) * DLZZAZ + i)
                 i = i + 1
             Loop Until (buf((13 + k * 12) * DLZZAZ + i - 1) = 0)
 
 
-            ADo(k) = CStr(System.Text.Encoding.UTF7.GetString(bbb))
+            ADo(k) = CStr(System.Text.Encoding.UTF7.GetString(bajty))
 
             ' decimal place
             For i = 0 To DLZZAZ - 1
-                bbb(i) = 0
+                bajty(i) = 0
             Next
             i = 0
             Do
-                bbb(i) = buf((14 + k * 12) * DLZZAZ + i)
+                bajty(i) = buf((14 + k * 12) * DLZZAZ + i)
                 i = i + 1
             Loop Until (buf((14 + k * 12) * DLZZAZ + i - 1) = 0)
 
 
-            DecPlace(k) = CInt(System.Text.Encoding.UTF7.GetString(bbb))
+            DecPlace(k) = CInt(System.Text.Encoding.UTF7.GetString(bajty))
             ' Tu je to prepocitané
             Select Case DecPlace(k)
                 Case 1
@@ -689,14 +689,14 @@ Public Class frmWelrivex
 
     Sub Meno2OutBuf(ByVal meno As String)
         Dim dlz As Integer
-        Dim bbb() As Byte
+        Dim bajty() As Byte
         Dim i As Integer
 
         dlz = Len(meno)
-        bbb = System.Text.Encoding.UTF7.GetBytes(meno)
+        bajty = System.Text.Encoding.UTF7.GetBytes(meno)
         For i = 0 To 31
             If (i < dlz) Then
-                OutBuf(2 + i) = bbb(i)
+                OutBuf(2 + i) = bajty(i)
             Else
                 OutBuf(2 + i) = 0
             End If
@@ -1040,12 +1040,12 @@ Public Class frmWelrivex
                         OutBuf(1) = CMDREADB
                         RecNum = 0
                         pocblokvdat = 0
-                        Dim jSd As Integer
+                        Dim pocetZaznamov As Integer
                         If Ethernet Then
-                            jSd = (WelrivexSubDlz \ DLZZAZ) + 1 ' ostáva nula pri celistveho delenia
+                            pocetZaznamov = (WelrivexSubDlz \ DLZZAZ) + 1 ' ostáva nula pri celistveho delenia
                             DlzOdp = WelrivexSubDlz + 3
-                            OutBuf(2) = CByte(jSd Mod 256)
-                            OutBuf(3) = CByte(jSd \ 256)
+                            OutBuf(2) = CByte(pocetZaznamov Mod 256)
+                            OutBuf(3) = CByte(pocetZaznamov \ 256)
                             OutBuf(4) = 0
                             OutBuf(5) = 0
                             NetworkSumaAWrite(7) '+1 na delicku sumu

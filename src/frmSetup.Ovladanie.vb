@@ -175,9 +175,9 @@ Partial Public Class frmSetup
     ''' </summary>
     Private Sub nudDP1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudDP1.ValueChanged, nudDP2.ValueChanged, nudDP3.ValueChanged, nudDP4.ValueChanged, nudDP5.ValueChanged, nudDP6.ValueChanged
         Dim c As Integer
-        Dim znak As NumericUpDown = sender
-        c = Replace(CStr(znak.Name), "nudDP", "")
-        DecPlace(c - 1 + posun(c - 1)) = znak.Value
+        Dim nud As NumericUpDown = sender
+        c = Replace(CStr(nud.Name), "nudDP", "")
+        DecPlace(c - 1 + posun(c - 1)) = nud.Value
         Form1.NastavParam()
     End Sub
 End Class
