@@ -561,7 +561,7 @@ Partial Public Class Form1
             Dim VelkostPoleTextu As SizeF = xg.MeasureString(PalCas.ToString, FntMaly)
             xg.FillRectangle(brushRect, (poz + 2) - VelkostPoleTextu.Width, posY + 10, VelkostPoleTextu.Width, VelkostPoleTextu.Height)
 
-            xg.DrawString(CStr(PalCas.ToString), FntMaly, brshCierny, (poz + 2) - VelkostPoleTextu.Width, posY + 10)
+            xg.DrawString(PalCas.ToString, FntMaly, brshCierny, (poz + 2) - VelkostPoleTextu.Width, posY + 10)
         ElseIf MerCas = 2 Then
             poz = DateDiff(DateInterval.Second, cas(zac), cas(XmcZ))
             poz = poz * (SirX - 1 - 40) / CelyCas + ZacX + 40 'lebo prve

@@ -977,7 +977,7 @@ Partial Public Class Form1
     End Sub
 
     Private Sub btnJazyk_Click(sender As Object, e As EventArgs) Handles btnJazyk.Click
-        Dim bajty() As Byte = New Byte(1) {}
+        Dim bajty() As Byte
         Dim kodJazyka As String
 
         If Jazyk = JazykSlovensky Then

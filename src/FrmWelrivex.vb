@@ -236,7 +236,7 @@ Public Class frmWelrivex
         ReDim bufnadat(WelrivexSubDlz * DLZZAZ - 1)
         MenoSuboruPS = SelFiles(0, 0)
         Meno2OutBuf(MenoSuboruPS)
-        lblPriebeh.Text = CStr(0) & "%"
+        lblPriebeh.Text = "0%"
         pbPriebeh.Value = 0
         System.Windows.Forms.Application.DoEvents()
         OutBuf(0) = STX
@@ -388,7 +388,7 @@ Public Class frmWelrivex
         ReDim bufnadat(WelrivexSubDlz - 1)
         MenoSuboruPS = SelFiles(0, 0)
         Meno2OutBuf(MenoSuboruPS)
-        lblPriebeh.Text = CStr(0) & "%"
+        lblPriebeh.Text = "0%"
         pbPriebeh.Value = 0
         System.Windows.Forms.Application.DoEvents()
         OutBuf(0) = STX
@@ -635,7 +635,7 @@ Public Class frmWelrivex
                 i = i + 1
             Loop Until (buf((12 + k * 12) * DLZZAZ + i - 1) = 0)
 
-            AOd(k) = CStr(System.Text.Encoding.UTF7.GetString(bajty))
+            AOd(k) = System.Text.Encoding.UTF7.GetString(bajty)
             ' ADo
             For i = 0 To DLZZAZ - 1
                 bajty(i) = 0
@@ -647,7 +647,7 @@ Public Class frmWelrivex
             Loop Until (buf((13 + k * 12) * DLZZAZ + i - 1) = 0)
 
 
-            ADo(k) = CStr(System.Text.Encoding.UTF7.GetString(bajty))
+            ADo(k) = System.Text.Encoding.UTF7.GetString(bajty)
 
             ' decimal place
             For i = 0 To DLZZAZ - 1
@@ -705,14 +705,13 @@ Public Class frmWelrivex
     End Sub
 
     Private Sub SerialPort1_DataReceived1(ByVal sender As Object, ByVal e As System.IO.Ports.SerialDataReceivedEventArgs) Handles SerialPort1.DataReceived
-        Dim dl As Integer
         If ZrusCom Then
-            dl = SerialPort1.Read(Sprava, 0, SerialPort1.BytesToRead)
+            SerialPort1.Read(Sprava, 0, SerialPort1.BytesToRead)
             Exit Sub
         End If
         If SerialPort1.BytesToRead <> DlzOdp Then Exit Sub
         Try
-            dl = SerialPort1.Read(Sprava, 0, DlzOdp)
+            SerialPort1.Read(Sprava, 0, DlzOdp)
         Catch ex As Exception
             MessageBox.Show(ex.Message)
         End Try
@@ -814,12 +813,11 @@ Public Class frmWelrivex
                     j = InStr(menoS1, ",")
                     Dim dlz As String
                     dlz = Mid(menoS1, j + 1)
-                    menoS1 = Strings.Left(menoS1, CInt(j - 1))
+                    menoS1 = Strings.Left(menoS1, j - 1)
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2)
                     datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm", Globalization.CultureInfo.InvariantCulture)
-                    datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
                     pole = New ListViewItem(menoS1, 0)
@@ -851,12 +849,11 @@ Public Class frmWelrivex
                     j = InStr(menoS1, ",")
                     Dim dlz As String
                     dlz = Mid(menoS1, j + 1)
-                    menoS1 = Strings.Left(menoS1, CInt(j - 1))
+                    menoS1 = Strings.Left(menoS1, j - 1)
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2) & ":" & Mid(menoS1, 18, 2)
                     datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
-                    datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
 
@@ -887,17 +884,14 @@ Public Class frmWelrivex
 
                     Dim menoS1 As String
                     menoS1 = System.Text.Encoding.UTF7.GetString(buf)
-                    Dim pocet As Integer
-                    pocet = Len(menoS1)
                     j = InStr(menoS1, ",")
                     Dim dlz As String
                     dlz = Mid(menoS1, j + 1, Len(menoS1) - j)
-                    menoS1 = Strings.Left(menoS1, CInt(j - 1))
+                    menoS1 = Strings.Left(menoS1, j - 1)
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2)
                     datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm", Globalization.CultureInfo.InvariantCulture)
-                    datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
                     pole = New ListViewItem(menoS1, 0)
@@ -925,17 +919,14 @@ Public Class frmWelrivex
                     Dim menoS1 As String
                     menoS1 = System.Text.Encoding.UTF7.GetString(buf)
 
-                    Dim pocet As Integer
-                    pocet = Len(menoS1)
                     j = InStr(menoS1, ",")
                     Dim dlz As String
                     dlz = Mid(menoS1, j + 1, Len(menoS1) - j)
-                    menoS1 = Strings.Left(menoS1, CInt(j - 1))
+                    menoS1 = Strings.Left(menoS1, j - 1)
                     Dim datS As String
 
                     datS = Mid(menoS1, 12, 2) & "." & Mid(menoS1, 10, 2) & "." & Mid(menoS1, 6, 4) & " " & Mid(menoS1, 14, 2) & ":" & Mid(menoS1, 16, 2) & ":" & Mid(menoS1, 18, 2)
                     datum = Date.ParseExact(datS, "dd.MM.yyyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture)
-                    datumR = Nothing
                     datumR = CStr(datum)
                     Dim pole As ListViewItem
                     pole = New ListViewItem(menoS1, 0)
@@ -1186,8 +1177,6 @@ Public Class frmWelrivex
                                         'DBA data na PV
 
                                     Else
-                                        Dim pracAdresar As String
-                                        pracAdresar = CurDir()
 
                                         My.Computer.FileSystem.WriteAllBytes(CestaVPriecinku("\dbf\", MenoSuboruPS), bufnadat, False)
 

@@ -6,7 +6,6 @@ Public Class frmFind
     Private Sub btnNajdi_Click(sender As Object, e As EventArgs) Handles btnNajdi.Click
         Dim myRadioButton As RadioButton
         Dim myRadioButtonP As RadioButton
-        Dim casync As Date
         '
         'Z grupbox1 nájdem, ktorý rb je zaškrtnutý
         'odstránim písmeno K
@@ -42,8 +41,7 @@ Public Class frmFind
                 AnaP(0, kanF7 - 1, podmF7)
             Case 7
                 'finding the answer by time
-                casync = dtp1.Value
-                NajdiCas(casync)
+                NajdiCas(dtp1.Value)
             ' The sample number entered is 1-based; subtracting 1 gives the array index.
             Case 8
                 'finding the answer by sample number

@@ -10,7 +10,7 @@ Partial Public Class frmSetup
         If ZdrojDat = 3 Then Exit Sub
         Dim lbl As Label
         lbl = sender
-        Dim c As Integer = Replace(CStr(lbl.Name), "lblAOd", "")
+        Dim c As Integer = Replace(lbl.Name, "lblAOd", "")
         Dim tx As String = TextCH(110)
         Dim tt As String = TextCH(111)
         Dim def As String = lbl.Text
@@ -32,7 +32,7 @@ Partial Public Class frmSetup
         If ZdrojDat = 3 Then Exit Sub
         Dim lbl As Label
         lbl = sender
-        Dim c As Integer = Replace(CStr(lbl.Name), "lblADo", "")
+        Dim c As Integer = Replace(lbl.Name, "lblADo", "")
         Dim tx As String = TextCH(110)
         Dim tt As String = TextCH(111)
         Dim def As String = lbl.Text
@@ -53,7 +53,7 @@ Partial Public Class frmSetup
         If ZdrojDat = 3 Then Exit Sub
         Dim lbl As Label
         lbl = sender
-        Dim c As Integer = Replace(CStr(lbl.Name), "lblAUn", "")
+        Dim c As Integer = Replace(lbl.Name, "lblAUn", "")
         Dim tx As String = TextCH(110)
         Dim tt As String = TextCH(111)
         Dim def As String = lbl.Text
@@ -176,7 +176,7 @@ Partial Public Class frmSetup
     Private Sub nudDP1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles nudDP1.ValueChanged, nudDP2.ValueChanged, nudDP3.ValueChanged, nudDP4.ValueChanged, nudDP5.ValueChanged, nudDP6.ValueChanged
         Dim c As Integer
         Dim nud As NumericUpDown = sender
-        c = Replace(CStr(nud.Name), "nudDP", "")
+        c = Replace(nud.Name, "nudDP", "")
         DecPlace(c - 1 + posun(c - 1)) = nud.Value
         Form1.NastavParam()
     End Sub
