@@ -366,10 +366,8 @@ Partial Public Class Form1
                     Kresli()
                 End If
 
-            ' Keys.ShiftKey Or Keys.LButton equals Keys.ControlKey (16 Or 1 = 17). With the
-            ' Control modifier, this case therefore matches pressing Ctrl on its own, which cycles
-            ' the shift mode.
-            Case Keys.Control Or Keys.ShiftKey Or Keys.LButton
+            ' Pressing Ctrl on its own cycles the shift mode.
+            Case Keys.Control Or Keys.ControlKey
                 PosunRezim()
 
                 'Nastavenie bodov xMČ1 a xMČ2
