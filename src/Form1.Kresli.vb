@@ -366,7 +366,7 @@ Partial Public Class Form1
 
 
                         ' *** zaciatok ***
-                        'pocitam Ysharp prve
+                        'pocitam Y prve
 
                         hodnota = DInp(i, p) * ROZSAH * -0.95
                         posyA1 = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2
@@ -399,7 +399,7 @@ Partial Public Class Form1
 
 
                         ' *** zaciatok ***
-                        'pocitam Ysharp prve
+                        'pocitam Y prve
 
                         hodnota = DOut(i, j - 11) * ROZSAH * -0.95
                         posyA1 = (hodnota) / ROZSAH * (2 - SirYIO + 2) + ZacY + SirYIO - 2

@@ -371,7 +371,7 @@ Partial Public Class Form1
                 PosunRezim()
 
                 'Nastavenie bodov xMČ1 a xMČ2
-            Case Keys.A 'posun do - X1 po body thumblayoute - tlačítko tlačítko A
+            Case Keys.A 'posun do - X1 po body - tlačítko A
                 ' A and S move the first measuring point, K and L the second. Each key moves its
                 ' point only while it stays strictly between zac, the other point and kon.
                 If XmcZ - krok > zac Then
@@ -379,21 +379,21 @@ Partial Public Class Form1
 
                     Kresli()
                 End If
-            Case Keys.S 'posun dopredu X1 po body thumblayout - tlačítko S
+            Case Keys.S 'posun dopredu X1 po body - tlačítko S
                 If XmcZ + krok < XmcK Then
                     XmcZ = XmcZ + krok
 
                     Kresli()
                 End If
 
-            Case Keys.K 'posun do X2 po body thumblayoute - tlačítko K
+            Case Keys.K 'posun do X2 po body - tlačítko K
                 If XmcK - krok > XmcZ Then
                     XmcK = XmcK - krok
 
                     Kresli()
                 End If
 
-            Case Keys.L 'posun dopredu X2 po body thumblayout - tlačítko L
+            Case Keys.L 'posun dopredu X2 po body - tlačítko L
                 If XmcK + krok < (kon) Then
                     XmcK = XmcK + krok
 
@@ -551,7 +551,7 @@ Partial Public Class Form1
         j = Len(SaveFileDialog2.FileName)
         MenoSuboru = Strings.Right(SaveFileDialog2.FileName, j - ik)
         ' Only the extension is changed, so a folder with "csv" in its name stays as it is.
-        mds = Path.ChangeExtension(SaveFileDialog2.FileName, ".def") 'súbor networx - nastavenie kanálov
+        mds = Path.ChangeExtension(SaveFileDialog2.FileName, ".def") 'súbor .def - nastavenie kanálov
         VymenDIR(mds, "dbf", "welrivexPar")
 
         ' ZapisSubor sees the exported range as 0 to kon2 - zac2.
@@ -675,7 +675,7 @@ Partial Public Class Form1
         End If
     End Sub
     Private Sub ZoomAll()
-        If MerCas = 3 Then        'Ak je funkcia merania času, zoomovar sa na nameraný interval
+        If MerCas = 3 Then        'Ak je funkcia merania času, zoomuje sa na nameraný interval
             ' Shows the measured interval with one sample of margin on each side where there is
             ' one, and ends the measurement.
             zac = Math.Max(XmcZ - 1, 0)

@@ -196,7 +196,7 @@ Partial Public Class Form1
             textWrtr.WriteLine(COMMport & ";" & COMMbaud.ToString)
             'dbx
             textWrtr.WriteLine(frmGNRSetup.cbDBX.Checked.ToString)
-            'archimedes
+            'archivacia
             frmGNRSetup.rbA2.Checked = True
             ' The mode field 2 matches rbA2, which is checked just above.
             textWrtr.WriteLine(frmGNRSetup.cbArch.Checked.ToString & ";2")

@@ -40,7 +40,7 @@ Public Class frmWelrivex
     End Sub
 
 
-    Sub InitPort() 'navazeie komunikacie
+    Sub InitPort() 'nadviazanie komunikacie
         PrebiehaKomunikacia = True
         Zakazbtn()
 
@@ -81,7 +81,7 @@ Public Class frmWelrivex
     Private Sub frmWelrivex_VisibleChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
         chyba = 0
         If Me.Visible = True Then
-            InitPort() 'navazeie komunikacie
+            InitPort() 'nadviazanie komunikacie
         End If
 
     End Sub
