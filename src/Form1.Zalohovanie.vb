@@ -97,7 +97,6 @@ Partial Public Class Form1
         Dim Hod As Integer
         Dim Den As Integer
         Dim Mes As Integer
-        Dim Rok As Integer
         Dim DenVT As Integer
 
         ' The first tick that lands on minute 0 switches the timer to 3600000 ms (one hour), so
@@ -114,7 +113,6 @@ Partial Public Class Form1
             Den = DateAndTime.Day(Now)
             DenVT = Weekday(Now, FirstDayOfWeek.Monday)
             Mes = Month(Now)
-            Rok = Year(Now)
 
             If frmGNRSetup.rbA1.Checked And TimerArch.Interval = 3600000 Then
                 Zalohuj()
