@@ -83,8 +83,9 @@ Partial Public Class Form1
             'ak je v grafe X - výpis váh vstupy a grafy - výpis hodnôt vstupu
 
             If frmGNRSetup.cbDBX.Checked = True Then
+                ' The rows start where Kresli draws them, at ZacY 25: 24 after the one-pixel shift.
                 'počet riadkov na zoznam hodnôt:
-                posunIndex = (y - 45) \ SirYA
+                posunIndex = (y - 24) \ SirYA
 
                 If posunIndex < PA Then
                     'triget v oblasti V0 - V.
@@ -140,7 +141,7 @@ Partial Public Class Form1
                 Else
                     'trigger v oblasti I0 - I4.
 
-                    y = y - 45 - PA * SirYA
+                    y = y - 24 - PA * SirYA
 
                     'počet riadkov na zoznam hodnôt:
                     posunIndex = y \ SirYIO

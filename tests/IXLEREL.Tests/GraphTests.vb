@@ -109,7 +109,7 @@ Public Class GraphTests
         Assert.Equal({1, 0, 0}, {PA, PI, PO})
         f.btnK.PerformClick()
 
-        KlikniDoGrafu(f, 10, 1 + 45 + SirYA + SirYA \ 2)
+        KlikniDoGrafu(f, 10, 25 + SirYA + SirYA \ 2)
         Assert.Equal(60, f.Panel1.Left)
         Assert.Equal("A2", f.rbV0.Text)
         f.rbV3.PerformClick()
@@ -117,7 +117,7 @@ Public Class GraphTests
         Assert.Equal("A9", Global.IXLEREL.My.MyProject.Forms.frmSetup.lblAL2.Text)
         Assert.Equal(-200, f.Panel1.Left)
 
-        KlikniDoGrafu(f, 10, 1 + 45 + PA * SirYA + SirYIO \ 2)
+        KlikniDoGrafu(f, 10, 25 + PA * SirYA + SirYIO \ 2)
         Assert.Equal(60, f.Panel2.Left)
         f.rbI2.PerformClick()
         Assert.Equal(5, posun(6))
